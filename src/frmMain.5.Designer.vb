@@ -1,0 +1,59 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OTUVTRIMReg7 As System.Windows.Forms.ComboBox
+    Friend WithEvents OTUVTRIMReg3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents WriteReg23 As System.Windows.Forms.Button
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents ReadReg23 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents WOCTRIMReg18_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents WOCTRIMReg18_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents WOCTRIMLBL_7 As System.Windows.Forms.Label
+    Friend WithEvents WriteReg24 As System.Windows.Forms.Button
+    Friend WithEvents WOCTRIMLBL_3 As System.Windows.Forms.Label
+    Friend WithEvents ReadReg24 As System.Windows.Forms.Button
+    Friend WithEvents VOUTTRIMGB As System.Windows.Forms.GroupBox
+    Friend WithEvents VOUTTRIMReg19_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents VOUTTRIMReg19_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents VOUTTRIMReg19_6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents WriteReg25 As System.Windows.Forms.Button
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents ReadReg25 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents VOUTTRIM2Reg1A_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents VOUTTRIM2Reg1A_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents WriteReg26 As System.Windows.Forms.Button
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents ReadReg26 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents RIPCTRIMReg1B_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents RIPCTRIMReg1B_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents WriteReg27 As System.Windows.Forms.Button
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents ReadReg27 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Friend WithEvents FCTRLTGTReg1C_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents FCTRLTGTReg1C_6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents WriteReg28 As System.Windows.Forms.Button
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents ReadReg28 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox25 As System.Windows.Forms.GroupBox
+    Friend WithEvents FCTRLCFGReg1D_6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents FCTRLCFGReg1D_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents FCTRLCFGReg1D_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents FCTRLCFGReg1D_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents WriteReg29 As System.Windows.Forms.Button
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents ReadReg29 As System.Windows.Forms.Button
+
+End Class

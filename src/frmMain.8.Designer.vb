@@ -1,0 +1,63 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents chkGPIOport_one0 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGPIOport_one1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGPIOport_one2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGPIOport_one3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGPIOport_one4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGPIOport_one5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGPIOport_one6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGPIOport_one7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRepeatStart As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox28 As System.Windows.Forms.GroupBox
+    Friend WithEvents radioI2Cfreq15 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq12 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq11 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq10 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnGetHIDinfo As System.Windows.Forms.Button
+    Friend WithEvents btnClearHIDinfo As System.Windows.Forms.Button
+    Friend WithEvents btnGetDLLinfo As System.Windows.Forms.Button
+    Friend WithEvents txtGetHIDinfo As System.Windows.Forms.TextBox
+    Friend WithEvents txtGetDLLinfo As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox42 As System.Windows.Forms.GroupBox
+    Friend WithEvents radioSPIfreq4 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioSPIfreq3 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioSPIfreq2 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioSPIfreq1 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioSPIfreq0 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox29 As System.Windows.Forms.GroupBox
+    Friend WithEvents radioI2Cfreq5 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq4 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq3 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq2 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq1 As System.Windows.Forms.RadioButton
+    Friend WithEvents radioI2Cfreq0 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox30 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlSPIconfig As System.Windows.Forms.Panel
+    Friend WithEvents chkCS As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCPHA As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCPOL As System.Windows.Forms.CheckBox
+    Friend WithEvents manualbox As System.Windows.Forms.GroupBox
+    Friend WithEvents chk16bitAddr As System.Windows.Forms.CheckBox
+    Friend WithEvents btnCopyAddr As System.Windows.Forms.Button
+    Friend WithEvents btnBit11 As System.Windows.Forms.Button
+    Friend WithEvents lblBitName11 As System.Windows.Forms.Label
+    Friend WithEvents chkUseWP As System.Windows.Forms.CheckBox
+    Friend WithEvents lblI2CWP As System.Windows.Forms.Label
+    Friend WithEvents txtI2CWP As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents btnManualWrite1 As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtManualRegaddr As System.Windows.Forms.TextBox
+    Friend WithEvents txtUpDnManual As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtManualI2Caddr As System.Windows.Forms.TextBox
+    Friend WithEvents btnRead20496 As System.Windows.Forms.Button
+    Friend WithEvents btnManualWrite0 As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnBit0 As Windows.Forms.Button
+    Friend WithEvents btnBit1 As Windows.Forms.Button
+    Friend WithEvents btnBit2 As Windows.Forms.Button
+    Friend WithEvents btnBit3 As Windows.Forms.Button
+    Friend WithEvents btnBit4 As Windows.Forms.Button
+    Friend WithEvents btnBit5 As Windows.Forms.Button
+    Friend WithEvents btnBit6 As Windows.Forms.Button
+    Friend WithEvents btnBit7 As Windows.Forms.Button
+    Friend WithEvents btnBit8 As Windows.Forms.Button
+    Friend WithEvents btnBit9 As Windows.Forms.Button
+    Friend WithEvents btnBit10 As Windows.Forms.Button
+    Friend WithEvents lblBitName0 As Windows.Forms.Label
+    Friend WithEvents lblBitName1 As Windows.Forms.Label
+    Friend WithEvents lblBitName2 As Windows.Forms.Label
+    Friend WithEvents lblBitName3 As Windows.Forms.Label
+    Friend WithEvents lblBitName4 As Windows.Forms.Label
+    Friend WithEvents lblBitName5 As Windows.Forms.Label
+    Friend WithEvents lblBitName6 As Windows.Forms.Label
+    Friend WithEvents lblBitName7 As Windows.Forms.Label
+    Friend WithEvents lblBitName8 As Windows.Forms.Label
+    Friend WithEvents lblBitName9 As Windows.Forms.Label
+    Friend WithEvents lblBitName10 As Windows.Forms.Label
+    Friend WithEvents GroupBox18 As Windows.Forms.GroupBox
+    Friend WithEvents btnWrite31 As Windows.Forms.Button
+    Friend WithEvents btnFindI2Caddr As Windows.Forms.Button
+    Friend WithEvents btnWrite30 As Windows.Forms.Button
+    Friend WithEvents cboDeviceAddr0 As Windows.Forms.ComboBox
+    Friend WithEvents Label106 As Windows.Forms.Label
+    Friend WithEvents cboDeviceAddr1 As Windows.Forms.ComboBox
+    Friend WithEvents gBox_CSVwrite As Windows.Forms.GroupBox
+    Friend WithEvents rbtn_CSVwrite2 As Windows.Forms.RadioButton
+    Friend WithEvents rbtn_CSVwrite1 As Windows.Forms.RadioButton
+    Friend WithEvents rbtn_CSVwrite0 As Windows.Forms.RadioButton
+    Friend WithEvents FAULT0 As Windows.Forms.CheckBox
+    Friend WithEvents lblINTFLG_MASK7 As Windows.Forms.Label
+    Friend WithEvents INTFLGMASKREG13_7 As Windows.Forms.CheckBox
+    Friend WithEvents lblINTFLG_MASK_DETAIL0 As Windows.Forms.Label
+    Friend WithEvents lblINTFLG_MASK_DETAIL7 As Windows.Forms.Label
+    Friend WithEvents lblINTFLG_MASK_DETAIL3 As Windows.Forms.Label
+    Friend WithEvents lblINTFLG_MASK_DETAIL2 As Windows.Forms.Label
+    Friend WithEvents lblINTFLG_MASK_DETAIL1 As Windows.Forms.Label
+    Friend WithEvents Label40 As Windows.Forms.Label
+    Friend WithEvents Label39 As Windows.Forms.Label
+    Friend WithEvents gBox_Search_I2C_ADDR As Windows.Forms.GroupBox
+    Friend WithEvents btnSearchAllSlaveAddr0 As Windows.Forms.Button
+    Friend WithEvents numUpDnSlaveAddrSweep2 As Windows.Forms.NumericUpDown
+    Friend WithEvents numUpDnSlaveAddrSweep1 As Windows.Forms.NumericUpDown
+    Friend WithEvents numUpDnSlaveAddrSweep0 As Windows.Forms.NumericUpDown
+    Friend WithEvents Label80 As Windows.Forms.Label
+    Friend WithEvents Label79 As Windows.Forms.Label
+    Friend WithEvents Label43 As Windows.Forms.Label
+    Friend WithEvents Label41 As Windows.Forms.Label
+    Friend WithEvents Label81 As Windows.Forms.Label
+    Friend WithEvents chkbox_CheckICVariant As Windows.Forms.CheckBox
+    Friend WithEvents chkboxLinkRegAddrStSp As Windows.Forms.CheckBox
+    Friend WithEvents numUpDnSlaveAddrSweep3 As Windows.Forms.NumericUpDown
+    Friend WithEvents Label105 As Windows.Forms.Label
+    Friend WithEvents Label107 As Windows.Forms.Label
+
+End Class
