@@ -442,6 +442,7 @@ Partial Public Class frmMain
                         ByVal clockPhase As Byte, _
                         ByVal slaveSelect As Byte)
 
+        CType(HID, _HIDmicro).isilhid_setSPIconfig(clockPolarity, clockPhase, slaveSelect)
 
     End Sub
 

@@ -395,7 +395,7 @@ Module modGlobalSub
     ''' does the normal write to SlaveAddr. EEwrite waits EEdly ms before the WRdly wait.
     ''' </summary>
     Public Sub WriteI2C(ByVal SlaveAddr As Byte, ByVal WPSlaveAddr As Byte, ByVal TestSlaveAddr As Byte, ByVal regVal As Int32,
-                        ByVal wordMSB As Int32, ByVal wordLSB As Int32, ByVal WPactive As Boolean,
+                        ByVal wordMSB As Int32, ByVal wordLSB As Int32, Optional ByVal WPactive As Boolean = False,
                         Optional ByVal WriteTwoByte As Boolean = False, Optional ByVal UseBit14 As Boolean = False, Optional ByVal EEwrite As Boolean = False,
                         Optional ByVal IgnoreNack As Boolean = False,
                         Optional ByVal WRdly As Int32 = 0, Optional ByVal EEdly As Int32 = 30, Optional ByVal TwoByteRegAddr As Boolean = False, Optional preventStatusHandler As Boolean = False)
@@ -565,7 +565,7 @@ Module modGlobalSub
     ''' Returns a Byte array of NumBytes. On failure, except a NACK with IgnoreNack, it logs
     ''' &amp;HFFFF and returns an all-zero array, which looks the same as registers reading 0.
     ''' </summary>
-    Public Function ReadI2C(ByVal SlaveAddr As Byte, ByVal TestSlaveAddr As Byte, ByVal regVal As Int32, ByVal WriteTwoByte As Boolean, ByVal NumBytes As Byte,
+    Public Function ReadI2C(ByVal SlaveAddr As Byte, ByVal TestSlaveAddr As Byte, ByVal regVal As Int32, Optional ByVal WriteTwoByte As Boolean = False, Optional ByVal NumBytes As Byte = 1,
                             Optional ByVal IgnoreNack As Boolean = False, Optional ByVal TwoByteRegAddr As Boolean = False,
                             Optional preventStatusHandler As Boolean = False)
 

@@ -6,7 +6,9 @@ Module modSupport
     ''' Blocks the calling thread, so on the UI thread the window does not repaint during the wait.
     ''' Pause keeps the UI responsive.
     ''' </summary>
-    Declare Sub Sleep Lib "kernel32.dll" (ByVal dwMilliseconds As Integer)
+    Public Sub Sleep(ByVal dwMilliseconds As Integer)
+        System.Threading.Thread.Sleep(dwMilliseconds)
+    End Sub
 
     Public Function getControlFromName(Page As Control, controlName As String) As Control
         ' Can be called from the Form_Load event procedure or a user-defined procedure outside 

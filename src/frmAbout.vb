@@ -1,0 +1,9 @@
+Public Class frmAbout
+
+    Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "About " & My.Application.Info.Title
+        lblProduct.Text = My.Application.Info.ProductName
+        lblVersion.Text = "Version " & My.Application.Info.Version.ToString
+    End Sub
+
+End Class
