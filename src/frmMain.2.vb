@@ -352,6 +352,8 @@ Partial Public Class frmMain
         'the Application.Exit appears to prevent the form from hanging after a
         'USB uninstall enumeration event
 
+        ' Application.Exit raises FormClosing again on this form (Mono does so), so that pass returns.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Return
         Call formclosingHIDtasks()
         Application.Exit()
 
