@@ -438,11 +438,11 @@ Partial Public Class frmMain
             iIndex = ToDecimal(registervalue, 4, 2)
             CONVCFG54.SelectedIndex = iIndex    ''2-bit
         End If
-        If ToDecimal(registervalue, 4, 2) <= CONVCFG32.Items.Count - 1 Then
+        If ToDecimal(registervalue, 2, 2) <= CONVCFG32.Items.Count - 1 Then
             iIndex = ToDecimal(registervalue, 2, 2)
             CONVCFG32.SelectedIndex = iIndex  '' 2-bit
         End If
-        If ToDecimal(registervalue, 4, 2) <= CONVCFG80.Items.Count - 1 Then
+        If ToDecimal(registervalue, 0, 1) <= CONVCFG80.Items.Count - 1 Then
             iIndex = ToDecimal(registervalue, 0, 1)
             CONVCFG80.SelectedIndex = iIndex    ''1-bit
         End If

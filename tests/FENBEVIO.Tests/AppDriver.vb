@@ -16,13 +16,17 @@ Public Module AppDriver
     ''' <summary>The running main window; the program is started first if it is not running.</summary>
     Public ReadOnly Property MainForm As frmMain
         Get
-            If uiThread Is Nothing OrElse Not uiThread.IsAlive Then Start()
+            If mainWindow Is Nothing OrElse mainWindow.IsDisposed OrElse Not mainWindow.IsHandleCreated Then
+                If uiThread IsNot Nothing Then uiThread.Join(20000)
+                Start()
+            End If
             Return mainWindow
         End Get
     End Property
 
     Private Sub Start()
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Environment.SetEnvironmentVariable("ISILHID_SIM_ADDRS", "2A")
         mainWindow = Nothing
         uiThread = New Thread(Sub() GetType(frmMain).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         uiThread.SetApartmentState(ApartmentState.STA)
@@ -61,6 +65,7 @@ Public Module AppDriver
         Do Until pending.IsCompleted
             If Now > deadline Then Throw New TimeoutException("action did not finish; boxes: " & String.Join(" | ", boxes))
             Thread.Sleep(30)
+            If pending.IsCompleted OrElse Not mainWindow.IsHandleCreated Then Exit Do
             mainWindow.Invoke(Sub()
                                   For Each f As Form In OpenForms().Where(Function(x) x.Modal AndAlso x.Visible)
                                       Dim kind As String = f.GetType().FullName
@@ -96,6 +101,26 @@ Public Module AppDriver
         Run(Sub() result = getter())
         Return result
     End Function
+
+    ''' <summary>Brings the tab pages that hold the control to the front, as a user would, then clicks it.</summary>
+    Public Sub Click(ByVal target As Object)
+        If TypeOf target Is ToolStripItem Then
+            CType(target, ToolStripItem).PerformClick()
+            Return
+        End If
+        Dim parent As Control = CType(target, Control).Parent
+        Do While parent IsNot Nothing
+            If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = CType(parent, TabPage)
+            parent = parent.Parent
+        Loop
+        CType(target, Button).PerformClick()
+    End Sub
+
+    ''' <summary>Moves a track bar as a user's drag does: the value changes and Scroll is raised.</summary>
+    Public Sub Drag(ByVal bar As TrackBar, ByVal value As Integer)
+        bar.Value = value
+        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {EventArgs.Empty})
+    End Sub
 
     Private Function DefaultAnswer(ByVal box As Form) As DialogResult
         Dim buttons As MessageBoxButtons = CType(Field(box, "msgbox_buttons"), MessageBoxButtons)
