@@ -243,7 +243,8 @@ EndScript:
             File = "script_file_format.txt"                                                 'declare the file name to open
             ' The relative name is resolved against the current working directory.
             If System.IO.File.Exists(File) = True Then
-                System.Diagnostics.Process.Start(File)                                      'open the script file format file using the default text viewer
+                ' Mono's shell execute does not hand a document to xdg-open, so on Linux it is handed over directly.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then System.Diagnostics.Process.Start("xdg-open", File) Else System.Diagnostics.Process.Start(File) 'open the script file format file using the default text viewer
             Else
                 MsgBox("File Does Not Exist")
             End If

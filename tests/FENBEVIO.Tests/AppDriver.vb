@@ -122,6 +122,11 @@ Public Module AppDriver
         GetType(TrackBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Presses a key on a control, as the keyboard does: its KeyDown is raised.</summary>
+    Public Sub Press(ByVal target As Control, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New KeyEventArgs(key)})
+    End Sub
+
     Private Function DefaultAnswer(ByVal box As Form) As DialogResult
         Dim buttons As MessageBoxButtons = CType(Field(box, "msgbox_buttons"), MessageBoxButtons)
         Return If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
