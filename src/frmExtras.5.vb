@@ -29,7 +29,7 @@ Partial Public Class frmExtras
         ' match overwrites the earlier one. If no test matches, the 9122A file is used.
         If frmMain.convertervariant1.SelectedItem.ToString().Contains("9123A") Then myFilename = "testdef9123A.csv"
         If frmMain.convertervariant1.SelectedItem.ToString().Contains("9123B") Then myFilename = "testdef9123B.csv"
-        If frmMain.convertervariant1.SelectedItem.ToString().Contains("9116") Then myFilename = "testdef9116B.csv"
+        If frmMain.convertervariant1.SelectedItem.ToString().Contains("9116") Then myFilename = "testdef" & frmMain.convertervariant1.SelectedItem.ToString() & ".csv"
         Dim myPartNum As String = "ISL" & frmMain.convertervariant1.SelectedItem.ToString()
 
         Try
