@@ -413,6 +413,7 @@ Partial Public Class frmExtras
                                                     ' than by TestRegCount. Only the 8-bit layout names
                                                     ' them.
                                                     .Name = "lblRegBit" & CStr((thisRegAddr * 100) + Cnt1)
+                                                    AddHandler .Click, AddressOf lblRegBit_Click
                                                 End If
 
                                             End With

@@ -78,6 +78,8 @@ Partial Public Class frmExtras
 
     Private Sub WRITEOTP_OTP_RW_CMD(ByVal index As Integer)
         If index >= (OTPADDRESSSTART - 16) And index <= (OTPADDRESSSTOP - 16) Then
+            ' A row with no bit left to burn counts as programmed; a burn that times out does not.
+            OTPPGMSUCCESSFUL = True
 
             Dim miscdata20 As Byte()
             Dim ans As Integer
@@ -125,14 +127,13 @@ Partial Public Class frmExtras
                         '<<< POLL OTP_B7_RW UNTIL IT BECOMES 0 WAITING FOR THE WRITE COMPLETION
                     Loop
 
-                    ' OTPPGMSUCCESSFUL is set here only, and only when bit 7 cleared within the
-                    ' retry limit.
                     If count < 10 And optB7_RW = True Then
                         OTPPGMSUCCESSFUL = True
 
                     ElseIf count >= 10 Then
                         CALLISILMSGBOX("OTP Write took longer than expected time")
                         optB7_RW = False
+                        OTPPGMSUCCESSFUL = False
                         ' A timeout leaves this sub, so any higher bits still waiting in this
                         ' address are not burned.
                         Exit Sub

@@ -63,7 +63,8 @@ Public Module AppDriver
         Dim pending As IAsyncResult = mainWindow.BeginInvoke(action)
         Dim deadline As Date = Now.AddSeconds(120)
         Do Until pending.IsCompleted
-            If Now > deadline Then Throw New TimeoutException("action did not finish; boxes: " & String.Join(" | ", boxes))
+            If Now > deadline Then Throw New TimeoutException("action did not finish; boxes: " & String.Join(" | ", boxes) & "; forms: " &
+                                                              String.Join(" | ", OpenForms().Select(Function(x) x.GetType().Name & " " & x.Text & " " & x.Visible & " " & x.Modal)))
             Thread.Sleep(30)
             If pending.IsCompleted OrElse Not mainWindow.IsHandleCreated Then Exit Do
             mainWindow.Invoke(Sub()
@@ -102,7 +103,7 @@ Public Module AppDriver
         Return result
     End Function
 
-    ''' <summary>Brings the tab pages that hold the control to the front, as a user would, then clicks it.</summary>
+    ''' <summary>Brings the tab pages that hold the control to the front, as a user would, then clicks it (a label is clicked by raising its Click).</summary>
     Public Sub Click(ByVal target As Object)
         If TypeOf target Is ToolStripItem Then
             CType(target, ToolStripItem).PerformClick()
@@ -113,7 +114,11 @@ Public Module AppDriver
             If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = CType(parent, TabPage)
             parent = parent.Parent
         Loop
-        CType(target, Button).PerformClick()
+        If TypeOf target Is Button Then
+            CType(target, Button).PerformClick()
+        Else
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {EventArgs.Empty})
+        End If
     End Sub
 
     ''' <summary>Moves a track bar as a user's drag does: the value changes and Scroll is raised.</summary>
