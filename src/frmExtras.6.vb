@@ -66,8 +66,10 @@ Partial Public Class frmExtras
                                 ' in column 0 and the LSB in column 1.
                                 CType(getControlFromName(Me, "txtUpDnRegLSBn" & k), NumericUpDown).Value = RegVal2D(iRegAddrHex, 0)
                             Else
+                                ' The MSB box's handler stores into column 1, so the LSB is taken first.
+                                iTempVal = RegVal2D(iRegAddrHex, 1)
                                 CType(getControlFromName(Me, "txtUpDnRegMSBn" & k), NumericUpDown).Value = RegVal2D(iRegAddrHex, 0)
-                                CType(getControlFromName(Me, "txtUpDnRegLSBn" & k), NumericUpDown).Value = RegVal2D(iRegAddrHex, 1)
+                                CType(getControlFromName(Me, "txtUpDnRegLSBn" & k), NumericUpDown).Value = iTempVal
                             End If
                         Next
                         MyReader.Close()

@@ -186,6 +186,53 @@ Public Class BitwiseFormTests
         Assert.Equal("153 195", UiGet(Function() Find(Of NumericUpDown)(x, "txtUpDnRegLSBn11").Value & " " & Find(Of NumericUpDown)(x, "txtUpDnRegLSBn25").Value))
     End Sub
 
+    ''' <summary>Opens the form for 9122A with the given testdef file in an empty folder as the current folder.</summary>
+    Private Function OpenWithTestdef(ByVal lines() As String, ByRef boxes As List(Of String)) As frmExtras
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        If lines IsNot Nothing Then IO.File.WriteAllLines(IO.Path.Combine(folder, "testdef9122A.csv"), lines)
+        Dim home As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = folder
+        Try
+            Run(Sub()
+                    For Each open As frmExtras In Application.OpenForms.OfType(Of frmExtras)().ToList()
+                        open.Close()
+                    Next
+                    f.convertervariant1.SelectedIndex = 0
+                End Sub)
+            boxes = Run(Sub() Click(f.btnTestTrimForm))
+        Finally
+            Environment.CurrentDirectory = home
+        End Try
+        Return UiGet(Function() Application.OpenForms.OfType(Of frmExtras)().Single())
+    End Function
+
+    <Fact>
+    Public Sub MissingOrForeignTestdefFileBuildsNoRegisterPages()
+        Dim boxes As List(Of String) = Nothing
+        Dim header() As String = IO.File.ReadAllLines("testdef9122A.csv")
+        header(1) = "PART,ISL9123,A"
+        Dim x As frmExtras = OpenWithTestdef(header, boxes)
+        Assert.Equal({"Invalid part number in file, not matching ISL9122A. Please verify load file."}, boxes)
+        Assert.Equal(1, UiGet(Function() x.tabBank.TabCount))
+        x = OpenWithTestdef(Nothing, boxes)
+        Assert.Equal({"The required load file doesn't exist"}, boxes)
+        Assert.Equal(1, UiGet(Function() x.tabBank.TabCount))
+    End Sub
+
+    <Fact>
+    Public Sub SixteenBitRegisterSetOpensIntoHighAndLowByte()
+        Dim boxes As List(Of String) = Nothing
+        Dim lines() As String = IO.File.ReadAllLines("testdef9122A.csv").Take(16).
+            Concat({"TABNAME,Wide", "REG,WIDE,03,RW,0", "BITS," & String.Join(",", Enumerable.Range(0, 16).Select(Function(b) "W" & (15 - b)))}).ToArray()
+        lines(6) = "REGSIZE,16"
+        Dim x As frmExtras = OpenWithTestdef(lines, boxes)
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllLines(path, {"0000", "0000", "0000", "0534"})
+        Run(Sub() Click(x.mnuOpen), files:={path})
+        Assert.Equal("5 52", UiGet(Function() Find(Of NumericUpDown)(x, "txtUpDnRegMSBn0").Value & " " & Find(Of NumericUpDown)(x, "txtUpDnRegLSBn0").Value))
+    End Sub
+
     <Fact>
     Public Sub SearchFindsRegisterAndBitNames()
         Dim x As frmExtras = OpenExtras()

@@ -90,6 +90,19 @@ Public Class LogAndScriptTests
     End Sub
 
     <Fact>
+    Public Sub ScriptAsksAboutABadLoopCountAndAMismatchedInterface()
+        Dim path As String = Script("1,0x18,WRITE,0x1A,0x11,0,I2C,twice", "2,0x18,WRITE,0x1A,0x22,0,SPMI", "3,0x18,WRITE,0x1C,0x33,0,I2C,abc")
+        SetChipRegister(&H1A, 0)
+        SetChipRegister(&H1C, 0)
+        Dim boxes As List(Of String) = Run(Sub() Click(f.btnScriptPath), answers:={DialogResult.No, DialogResult.OK, DialogResult.Yes, DialogResult.OK}, files:={path})
+        Assert.Equal(4, boxes.Count)
+        Assert.StartsWith("Incorrect format (not numeric) for number of loops at line::2", boxes(0))
+        Assert.StartsWith("Mismatch in Script file interface and GUI selected interface type at line::3", boxes(1))
+        Assert.Equal("File Load completed", boxes(3))
+        Assert.Equal({0, &H33}, {ChipRegister(&H1A), ChipRegister(&H1C)})
+    End Sub
+
+    <Fact>
     Public Sub FormatExampleOpensTheShippedFile()
         Assert.True(IO.File.Exists("script_file_format.txt"))
         Assert.Empty(Run(Sub() Click(f.btnScriptFormatExample)))

@@ -104,6 +104,28 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ReadFromAnAddressThatDoesNotAnswerReportsNackAndKeepsTheControls()
+        SetChipRegister(&H11, 90)
+        Run(Sub() Click(f.ReadReg17))
+        Dim boxes As List(Of String) = Run(Sub()
+                                               f.cboDeviceAddr0.SelectedIndex = &H33
+                                               Click(f.ReadReg17)
+                                               f.cboDeviceAddr0.SelectedIndex = 0
+                                           End Sub)
+        Assert.Equal({"Please check connections." & vbCrLf & "I2C NACK occured."}, boxes)
+        Assert.Equal("90", UiGet(Function() f.vset_dec_0.Text))
+        Assert.Equal({"0x33", "READ", "0x11", "0xFFFF", "1"}, UiGet(Function() Text.RegularExpressions.Regex.Replace(CStr(f.listBox_LOG.Items(f.listBox_LOG.Items.Count - 1)), " {2,}", ",").Split(","c).Skip(1).Take(5).ToArray()))
+    End Sub
+
+    <Fact>
+    Public Sub ReadAllStopsWhenTheBridgeIsGone()
+        modHID.HID.isilhid_close()
+        Dim boxes As List(Of String) = Run(Sub() Click(f.ReadAll))
+        Run(Sub() Click(f.btnHIDConnect))
+        Assert.Equal({"HID Communication: Error 9" & vbCrLf & "Please check USB and HID connectivity.", "Read All terminated."}, boxes)
+    End Sub
+
+    <Fact>
     Public Sub WriteRegisterSendsTheByteBuiltFromTheControls()
         SelectProduct(0)
         Run(Sub()
