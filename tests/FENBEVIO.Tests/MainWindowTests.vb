@@ -76,10 +76,16 @@ Public Class MainWindowTests
     Public Sub SlaveAddressChoiceRedirectsTrafficAndFindReadsRegister2()
         SetChipRegister(&H11, &H50, &H2A)
         Run(Sub()
-                f.cboDeviceAddr0.SelectedIndex = &H2A
+                f.txtI2Ctestaddr1.Text = "2A"
                 Click(f.ReadReg17)
             End Sub)
         Assert.Equal("80", UiGet(Function() f.vset_dec_0.Text))
+        SetChipRegister(&H11, &H21)
+        Run(Sub()
+                f.cboDeviceAddr0.SelectedIndex = &H18
+                Click(f.ReadReg17)
+            End Sub)
+        Assert.Equal("33", UiGet(Function() f.vset_dec_0.Text))
         SelectProduct(6)
         Dim boxes As List(Of String) = Run(Sub()
                                                f.chkbox_CheckICVariant.Checked = True
