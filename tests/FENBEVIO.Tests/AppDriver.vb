@@ -103,6 +103,25 @@ Public Module AppDriver
         Return result
     End Function
 
+    ''' <summary>Closes any open bitwise form; call it on the UI thread.</summary>
+    Public Sub CloseExtras()
+        For Each open As frmExtras In Application.OpenForms.OfType(Of frmExtras)().ToList()
+            open.Close()
+        Next
+    End Sub
+
+    ''' <summary>Closes an open bitwise form, selects the product and opens the form from the Engineering tab.</summary>
+    Public Function OpenExtras(Optional ByVal product As Integer = 0) As frmExtras
+        Dim window As frmMain = MainForm
+        Run(Sub()
+                CloseExtras()
+                window.convertervariant1.SelectedIndex = product
+                I2Ctestaddress = &H18
+                Click(window.btnTestTrimForm)
+            End Sub)
+        Return UiGet(Function() Application.OpenForms.OfType(Of frmExtras)().Single())
+    End Function
+
     ''' <summary>Brings the tab pages that hold the control to the front, as a user would, then clicks it (a label is clicked by raising its Click).</summary>
     Public Sub Click(ByVal target As Object)
         If TypeOf target Is ToolStripItem Then

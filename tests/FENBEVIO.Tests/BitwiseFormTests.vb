@@ -2,19 +2,6 @@ Public Class BitwiseFormTests
 
     Private ReadOnly f As frmMain = MainForm
 
-    ''' <summary>Closes an open bitwise form, selects the product and opens the form from the Engineering tab.</summary>
-    Private Function OpenExtras(Optional ByVal product As Integer = 0) As frmExtras
-        Run(Sub()
-                For Each open As frmExtras In Application.OpenForms.OfType(Of frmExtras)().ToList()
-                    open.Close()
-                Next
-                f.convertervariant1.SelectedIndex = product
-                I2Ctestaddress = &H18
-                Click(f.btnTestTrimForm)
-            End Sub)
-        Return UiGet(Function() Application.OpenForms.OfType(Of frmExtras)().Single())
-    End Function
-
     Private Function Find(Of T As Control)(ByVal x As frmExtras, ByVal name As String) As T
         Return CType(x.Controls.Find(name, True).Single(), T)
     End Function
@@ -195,9 +182,7 @@ Public Class BitwiseFormTests
         Environment.CurrentDirectory = folder
         Try
             Run(Sub()
-                    For Each open As frmExtras In Application.OpenForms.OfType(Of frmExtras)().ToList()
-                        open.Close()
-                    Next
+                    CloseExtras()
                     f.convertervariant1.SelectedIndex = 0
                 End Sub)
             boxes = Run(Sub() Click(f.btnTestTrimForm))

@@ -167,9 +167,7 @@ Public Class MainWindowTests
         SelectProduct(0)
         Dim saved As String = TempFile(Nothing)
         Run(Sub()
-                For Each open As frmExtras In Application.OpenForms.OfType(Of frmExtras)().ToList()
-                    open.Close()
-                Next
+                CloseExtras()
                 Drag(f.Reg14_19_4_0_0, 200)
                 Click(f.mnuFileSave)
             End Sub, files:={saved})

@@ -1,17 +1,5 @@
 Public Class OtpTests
 
-    Private ReadOnly f As frmMain = MainForm
-
-    Private Function OpenExtras() As frmExtras
-        Run(Sub()
-                For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is frmExtras).ToList()
-                    open.Close()
-                Next
-                f.convertervariant1.SelectedIndex = 0
-                Click(f.btnTestTrimForm)
-            End Sub)
-        Return UiGet(Function() Application.OpenForms.OfType(Of frmExtras)().Single())
-    End Function
 
     Private Function OtpForm() As frmOTPReg
         Return UiGet(Function() Application.OpenForms.OfType(Of frmOTPReg)().Single())
