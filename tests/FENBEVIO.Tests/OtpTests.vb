@@ -1,6 +1,5 @@
 Public Class OtpTests
 
-
     Private Function OtpForm() As frmOTPReg
         Return UiGet(Function() Application.OpenForms.OfType(Of frmOTPReg)().Single())
     End Function
