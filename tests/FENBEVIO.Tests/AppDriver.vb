@@ -41,6 +41,14 @@ Public Module AppDriver
         Do Until UiGet(Function() CBool(Field(mainWindow, "shown_raised", GetType(Form))))
             If Now > deadline Then Throw New TimeoutException("main window did not finish loading")
         Loop
+        ' Mono posts a BackgroundWorker's completion through one static control, made on the first
+        ' UI thread; after File > Exit the program starts again on a new thread, which needs its own.
+        Dim poster As FieldInfo = GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic)
+        Run(Sub()
+                Dim control As New Control()
+                control.CreateControl()
+                If poster IsNot Nothing Then poster.SetValue(Nothing, control)
+            End Sub)
     End Sub
 
     Private Function OpenForms() As List(Of Form)
