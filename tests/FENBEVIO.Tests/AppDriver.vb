@@ -51,6 +51,13 @@ Public Module AppDriver
             End Sub)
     End Sub
 
+    ''' <summary>A new file in the temp folder, holding lines if any are given.</summary>
+    Public Function TempFile(Optional ByVal lines As IEnumerable(Of String) = Nothing) As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+        If lines IsNot Nothing Then IO.File.WriteAllLines(path, lines)
+        Return path
+    End Function
+
     Private Function OpenForms() As List(Of Form)
         Try
             Return Application.OpenForms.Cast(Of Form)().ToList()

@@ -157,7 +157,7 @@ Public Class BitwiseFormTests
     <Fact>
     Public Sub SavedRegisterSetOpensBackIntoTheGroups()
         Dim x As frmExtras = OpenExtras()
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+        Dim path As String = TempFile()
         Run(Sub()
                 Find(Of NumericUpDown)(x, "txtUpDnRegLSBn11").Value = &H42
                 Click(x.mnuSave)
@@ -212,8 +212,7 @@ Public Class BitwiseFormTests
             Concat({"TABNAME,Wide", "REG,WIDE,03,RW,0", "BITS," & String.Join(",", Enumerable.Range(0, 16).Select(Function(b) "W" & (15 - b)))}).ToArray()
         lines(6) = "REGSIZE,16"
         Dim x As frmExtras = OpenWithTestdef(lines, boxes)
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
-        IO.File.WriteAllLines(path, {"0000", "0000", "0000", "0534"})
+        Dim path As String = TempFile({"0000", "0000", "0000", "0534"})
         Run(Sub() Click(x.mnuOpen), files:={path})
         Assert.Equal("5 52", UiGet(Function() Find(Of NumericUpDown)(x, "txtUpDnRegMSBn0").Value & " " & Find(Of NumericUpDown)(x, "txtUpDnRegLSBn0").Value))
     End Sub

@@ -11,9 +11,7 @@ Public Class LogAndScriptTests
     End Function
 
     Private Function Script(ParamArray rows() As String) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
-        IO.File.WriteAllLines(path, {"No,Slave,R/W,Register,Data,Status,Interface,Loops,Comment"}.Concat(rows))
-        Return path
+        Return TempFile({"No,Slave,R/W,Register,Data,Status,Interface,Loops,Comment"}.Concat(rows))
     End Function
 
     <Fact>
@@ -32,7 +30,7 @@ Public Class LogAndScriptTests
     Public Sub ClearEmptiesAndSaveWritesTheLines()
         Run(Sub() Click(f.ReadReg17))
         Dim lines() As String = LogLines()
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+        Dim path As String = TempFile()
         Run(Sub() Click(f.savelog), files:={path})
         Assert.Equal(lines, IO.File.ReadAllLines(path))
         Run(Sub() Click(f.clearlog))

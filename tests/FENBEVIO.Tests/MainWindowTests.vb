@@ -6,12 +6,6 @@ Public Class MainWindowTests
         Run(Sub() f.convertervariant1.SelectedIndex = index)
     End Sub
 
-    Private Function TempFile(ByVal lines As IEnumerable(Of String)) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
-        If lines IsNot Nothing Then IO.File.WriteAllLines(path, lines)
-        Return path
-    End Function
-
     <Fact>
     Public Sub StartUpOpensTabsConnectsAndSelects9122A()
         Dim state = UiGet(Function() New With {
@@ -165,7 +159,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub SaveWritesOneHexLinePerRegisterAndOpenLoadsAndWrites()
         SelectProduct(0)
-        Dim saved As String = TempFile(Nothing)
+        Dim saved As String = TempFile()
         Run(Sub()
                 CloseExtras()
                 Drag(f.Reg14_19_4_0_0, 200)
@@ -193,7 +187,7 @@ Public Class MainWindowTests
     Public Sub RegisterDumpSavesAll256Registers()
         SetChipRegister(&H0, &H12)
         SetChipRegister(&HFF, &HFE)
-        Dim dump As String = TempFile(Nothing)
+        Dim dump As String = TempFile()
         Assert.Equal({"dump completed"}, Run(Sub() Click(f.btnReadDump), files:={dump}))
         Dim lines() As String = IO.File.ReadAllLines(dump)
         Assert.Equal(256, lines.Length)

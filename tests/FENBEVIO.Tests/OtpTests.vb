@@ -76,8 +76,7 @@ Public Class OtpTests
     Public Sub OtpFormOpensAnOtpImageFile()
         Dim x As frmExtras = OpenExtras()
         Run(Sub() Click(x.READALLOTP), answers:={DialogResult.Yes})
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
-        IO.File.WriteAllLines(path, Enumerable.Range(1, 15).Select(Function(i) CStr(i * 16)))
+        Dim path As String = TempFile(Enumerable.Range(1, 15).Select(Function(i) CStr(i * 16)))
         Dim otp As frmOTPReg = OtpForm()
         Run(Sub() Click(otp.OpenToolStripMenuItem), answers:={DialogResult.Yes}, files:={path})
         Assert.Equal("0x10 0xF0 1 0 0 0 0", UiGet(Function() Label(otp, "OTPVALlbl17").Text & " " & Label(otp, "OTPVALlbl31").Text & " " &
