@@ -55,7 +55,7 @@ Partial Public Class frmExtras
                 Exit Sub
             End If
         Else
-
+            Call OTPFORMSHOW()
         End If
 
         Dim j As Byte

@@ -21,14 +21,33 @@ Public Class OtpTests
 
     <Fact>
     Public Sub ReadAllOtpShowsEveryRowInTheOtpForm()
-        BurnChipOtp(&H13, &H21)
         Dim x As frmExtras = OpenExtras()
+        BurnChipOtp(&H13, &H21)
         Assert.Empty(Run(Sub() Click(x.READALLOTP), answers:={DialogResult.Yes}).Except({"Ensure that the power is recycled and VIN set to 5V" & vbCrLf & "Click <Yes> to continue with OTP" & vbCrLf & "Click <No> to recycle power"}))
         Dim otp As frmOTPReg = OtpForm()
         Assert.Equal("0x21 0 1 0 0 0 0 1", UiGet(Function() Label(otp, "OTPVALREADlbl19").Text & " " &
                                                    String.Join(" ", Enumerable.Range(0, 7).Reverse().Select(Function(b) Label(otp, "OTPVALbitlbl" & (1900 + b)).Text))))
         Assert.Equal(Drawing.Color.Blue, UiGet(Function() Label(x, "lblRegBit1905").ForeColor))
         Assert.True(UiGet(Function() Enumerable.Range(&H10, 16).All(Function(a) otp.Controls.Find("OTPVALREADlbl" & a, True).Length = 1)))
+    End Sub
+
+    <Fact>
+    Public Sub ReadAllOtpDeclinedShowsTheHeldValuesWithoutReading()
+        Dim x As frmExtras = OpenExtras()
+        BurnChipOtp(&H14, &H21)
+        Run(Sub() Click(x.READALLOTP), answers:={DialogResult.Yes})
+        Dim shown As frmOTPReg = OtpForm()
+        Run(Sub() shown.Close())
+        BurnChipOtp(&H14, &H2)
+        Dim recorder As BridgeRecorder = BridgeRecorder.Attach()
+        Try
+            Run(Sub() Click(x.READALLOTP), answers:={DialogResult.No})
+            Assert.Empty(recorder.Calls)
+        Finally
+            recorder.Detach()
+        End Try
+        Dim otp As frmOTPReg = OtpForm()
+        Assert.Equal("0x21", UiGet(Function() Label(otp, "OTPVALREADlbl20").Text))
     End Sub
 
     <Fact>
@@ -62,10 +81,10 @@ Public Class OtpTests
 
     <Fact>
     Public Sub WriteOtpCrcBurnsTheHeaderComputedFromTheRows()
+        Dim x As frmExtras = OpenExtras()
         BurnChipOtp(&H11, &H5)
         BurnChipOtp(&H1F, &H80)
         Dim expected As Integer = Crc7(Enumerable.Range(&H11, 15).Select(Function(a) ChipOtp(a))) Or &H80
-        Dim x As frmExtras = OpenExtras()
         Run(Sub() Click(x.WRITEOTPCRC), answers:={DialogResult.Yes})
         Assert.Equal(expected, ChipOtp(&H10))
         Dim otp As frmOTPReg = OtpForm()
