@@ -201,6 +201,7 @@ Partial Public Class frmExtras
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -212,8 +213,10 @@ Partial Public Class frmExtras
         mybyte1 = CurrentGPIO1
         mybyte2 = CurrentGPIO2
         Try
-            HID.isilhid_setGPIOvalue(mybyte1, mybyte2)
+            status = HID.isilhid_setGPIOvalue(mybyte1, mybyte2)
+            If status <> 0 Then HIDnotConnect()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -288,9 +291,9 @@ Partial Public Class frmExtras
                 '--------------------------------------------------------
                 'write Data = >> 00h to &h14
                 WriteAddr(0) = 20 ' = decimal of &h14
-                ' DevAddrW8 already has bit 0 clear, so masking with &HFE writes the shifted
-                ' device address itself, e.g. &H98.
-                WriteData(0) = DevAddrW8 And &HFE
+                ' Register &H14 gets the shifted test address from txtI2Ctestaddr with bit 0
+                ' clear, e.g. &H2A gives &H54.
+                WriteData(0) = TestAddrW8 And &HFE
                 status = HID.isilhid_writeI2C(DevAddrW8, DataCnt, RegAddrCnt, WriteData, WriteAddr, False)
                 myindex = WriteAddr(0)
                 listboxobject.setvalues(status, myindex, WriteData(0), 0, SPIaddress, DevAddr, frmMain.cboInterfaceSel.SelectedIndex)
@@ -305,8 +308,7 @@ Partial Public Class frmExtras
                 WriteAddr(0) = 20 ' = decimal of &h14
                 DataCnt = 1
                 ReDim WriteData(DataCnt - 1)
-                ' Here bit 0 of the shifted address is set, e.g. &H98 becomes &H99. Register &H14
-                ' gets the address with its low bit at 1 here, and at 0 when entering test mode.
+                ' Here bit 0 of the shifted device address is set, e.g. &H98 becomes &H99.
                 WriteData(0) = DevAddrW8 Or &H1
                 status = HID.isilhid_writeI2C(DevAddrW8, DataCnt, RegAddrCnt, WriteData, WriteAddr, False)
                 myindex = WriteAddr(0)

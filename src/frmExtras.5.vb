@@ -457,6 +457,8 @@ CloseFile:
             End If
         Catch ex As Exception
             MsgBox(ex.Message + vbCrLf + ex.Source + vbCrLf + ex.StackTrace())
+            If MyParser IsNot Nothing Then MyParser.Close()
+            preventInputPause = False
         End Try
 
     End Sub
@@ -525,7 +527,9 @@ CloseFile:
                     For i As Integer = LBound(RegVal2D, 1) + 1 To 256
                         myRegVal = RegVal2D(i - 1, 0)
                         ' Lowercase hex padded to two digits, e.g. 10 gives "0a". Values above 255
-                        ' produce more digits.
+                        ' produce more digits. In two-byte mode the MSB in column 1 goes first, as
+                        ' File > Open reads it.
+                        If TwoByteWrite Then writer.Write(Hex(RegVal2D(i - 1, 1)).ToString.ToLower.PadLeft(2, "0"))
                         writer.WriteLine(Hex(myRegVal).ToString.ToLower.PadLeft(2, "0"))
                     Next
                 Else
@@ -545,6 +549,8 @@ CloseFile:
             End If
         Catch exc As Exception
             MsgBox(exc.Message)
+            If writer IsNot Nothing Then writer.Close()
+            Me.Text = old_title
         End Try
 
 

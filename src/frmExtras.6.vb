@@ -84,6 +84,9 @@ Partial Public Class frmExtras
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message & vbNewLine & ex.Source & vbNewLine & ex.StackTrace)
+                If MyReader IsNot Nothing Then MyReader.Close()
+                Me.Text = strTempString
+                preventInputPause = False
             End Try
         End With
     End Sub

@@ -358,8 +358,9 @@ Partial Public Class frmExtras
         ' Only GPIO bit 2 (mask 4) is driven. The other bits are held at the snapshot taken above
         ' for the whole run.
         HID.isilhid_setGPIOvalue(GPIObuf And (Not (4)), 0)
-        Dim BitBashDelayms = Convert.ToInt32(txtUpDnBBdelay.Value)
-        Dim BitBashCount = Convert.ToInt32(txtUpDnBBcount.Value)
+        ' The up/down values are read on the UI thread that owns them.
+        Dim BitBashDelayms = Convert.ToInt32(Me.Invoke(New Func(Of Decimal)(Function() txtUpDnBBdelay.Value)))
+        Dim BitBashCount = Convert.ToInt32(Me.Invoke(New Func(Of Decimal)(Function() txtUpDnBBcount.Value)))
         ' Each pass drives the line high for one delay and then low for one delay. For example, a
         ' count of 10 with a 5 ms delay takes about 100 ms plus call time.
         For i As Integer = 0 To BitBashCount - 1

@@ -112,11 +112,14 @@ Partial Public Class frmExtras
                     Pause(0)
 
                     ' Bit 7 of the command register stays high while the burn runs. Polling stops
-                    ' when it clears or after 10 retries of Pause(1), whichever comes first.
+                    ' when it clears or after 10 retries of Pause(1), whichever comes first, for
+                    ' each bit.
+                    optB7_RW = False
+                    count = 0
                     Do Until optB7_RW = True
                         '<<< POLL OTP_B7_RW UNTIL IT BECOMES 0 WAITING FOR THE WRITE COMPLETION
                         miscdata20 = ReadI2C(I2Caddress, 0, OTP_RW_CMD_ADDRESS, False, 1, False, False, False)
-                        listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, ans, 0, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
+                        listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, miscdata20(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
                         If (miscdata20(0) And &H80) = &H0 Or count >= 10 Then
                             optB7_RW = True
                         Else
@@ -201,14 +204,14 @@ Partial Public Class frmExtras
 
     Private Sub WRITEOTP_OTP_WR_DATA(ByVal index As Integer)
         WriteI2C(I2Caddress, 0, 0, OTP_WR_DATA, 0, index, False, False, False, False, False, 0, 30, False, False)
-        listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, OTP_WR_DATA, 0, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
+        listboxobject.setvalues(status, OTP_WR_DATA, index, 0, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
         Pause(0)
     End Sub
 
     Private Sub READOTP_OTP_RD_DATA(ByVal index As Integer)
         Dim miscdata4 As Byte()
         miscdata4 = ReadI2C(I2Caddress, 0, OTP_RD_DATA, False, 1, False, False, False)
-        listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, miscdata4(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
+        listboxobject.setvalues(status, OTP_RD_DATA, miscdata4(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
         Pause(1)
         'Really the 1 byte at miscdata4(0) needs to be compared with each of the addresses in OTP block to see if it is valid.
 
@@ -247,8 +250,9 @@ Partial Public Class frmExtras
             ' The 7-bit address is shifted left with R/W = 0. For example &H48 becomes &H90.
             SlaveAddr8 = CByte(SlaveAddr7 * 2 Or 0)
             ReDim AddrArr(NumAddrBytes - 1)
-            AddrArr(0) = 0
-            AddrArr(0) = regVal
+            ' The register address is sent high byte first, as in ReadI2C2.
+            AddrArr(0) = regVal \ 256
+            AddrArr(1) = regVal And &HFF
             If TwoByteWrite = False Then
                 NumBytes = 1
             Else
@@ -263,7 +267,7 @@ Partial Public Class frmExtras
             End If
 
             status = HID.isilhid_writeI2C(SlaveAddr8, NumBytes, NumAddrBytes, DataArr, AddrArr, False)
-            RegAddr = AddrArr(0)
+            RegAddr = regVal
             If WriteTwoByte = True Then
                 listboxobject.setvalues(status, RegAddr, DataArr(0) * 256 + DataArr(1), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
             ElseIf WriteTwoByte = False Then
@@ -312,9 +316,9 @@ Partial Public Class frmExtras
                 HandleStatus()
             End If
 
-            ' The byte just written, held in myreg, becomes the register address for the second
-            ' write.
-            AddrArr(0) = myreg
+            ' The second write goes to the requested register, high byte first.
+            AddrArr(0) = regVal \ 256
+            AddrArr(1) = regVal And &HFF
             If TwoByteWrite = False Then
                 DataArr(0) = wordLSB
             Else
@@ -323,7 +327,7 @@ Partial Public Class frmExtras
             End If
 
             status = HID.isilhid_writeI2C(SlaveAddr8, NumBytes, NumAddrBytes, DataArr, AddrArr, False)
-            Dim WPRegAddr As Integer = AddrArr(0)
+            Dim WPRegAddr As Integer = regVal
             If WriteTwoByte = True Then
                 listboxobject.setvalues(status, WPRegAddr, DataArr(0) * 256 + DataArr(1), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
             ElseIf WriteTwoByte = False Then

@@ -31,7 +31,7 @@ Partial Public Class frmMain
                 HIDnotConnect()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -42,8 +42,10 @@ Partial Public Class frmMain
         Dim mygpio2 As Byte = CurrentGPIO2
         Try
             'press writeGpio button when the HID is not properly connected to the PC; This TRY...CATCH was to bypass exceptions.
-            HID.isilhid_setGPIOvalue(mygpio1, mygpio2)
+            status = HID.isilhid_setGPIOvalue(mygpio1, mygpio2)
+            If status <> 0 Then HIDnotConnect()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub txtManualI2Caddr_TextChanged(sender As Object, e As EventArgs) Handles txtManualI2Caddr.TextChanged
@@ -84,9 +86,8 @@ Partial Public Class frmMain
         If numberIsNotValid("&H" & txtManualRegaddr.Text) Then
             txtManualRegaddr.Text = hexpad(0, myRegAddrBits)
         End If
-        ' The upper test compares against REGISTERMAX but clamps to myRegAddrMax, which
-        ' chk16bitAddr sets.
-        If Long.Parse(txtManualRegaddr.Text, Globalization.NumberStyles.HexNumber) > REGISTERMAX Then
+        ' The upper limit is myRegAddrMax, which chk16bitAddr sets.
+        If Long.Parse(txtManualRegaddr.Text, Globalization.NumberStyles.HexNumber) > myRegAddrMax Then
             txtManualRegaddr.Text = hexpad(myRegAddrMax, myRegAddrBits)
         End If
         If Long.Parse(txtManualRegaddr.Text, Globalization.NumberStyles.HexNumber) < 0 Then

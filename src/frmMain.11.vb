@@ -196,7 +196,7 @@ NextLine:
                         Catch ex As Exception                                                                   'catch other malformed line exceptions.
                             MsgBox("Script File read exception")
                             ' The rethrow reaches the outer handler, which skips EndScript, so the
-                            ' reader is not closed and the caption is not restored.
+                            ' reader is closed and the caption restored there.
                             Throw ex
                         End Try
 
@@ -219,6 +219,8 @@ EndScript:
             End If
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)                        'catch any exceptions and display them in a message box
+            If MyReader IsNot Nothing Then MyReader.Close()
+            Me.Text = temp
         End Try
     End Sub
     ''' <summary>

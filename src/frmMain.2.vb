@@ -68,11 +68,13 @@ Partial Public Class frmMain
 
                     If Not DoDump Then
 
-                        ' Writes one line per row of the first dimension and only column 0.
-                        ' Example: 10 becomes Hex "A", then "a", then "0a".
+                        ' Writes one line per row of the first dimension. Example: 10 becomes
+                        ' Hex "A", then "a", then "0a".
                         For r = LBound(RegVal2D, 1) + 1 To UBound(RegVal2D, 1) + 1
 
                             dummycnt = RegVal2D(r - 1, 0)
+                            ' In two-byte mode column 1 holds the MSB and goes first, as Open reads it.
+                            If TwoByteWrite Then fs_out.Write(Hex(RegVal2D(r - 1, 1)).ToString.ToLower.PadLeft(2, "0"))
                             fs_out.WriteLine(Hex(dummycnt).ToString.ToLower.PadLeft(2, "0"))
 
                         Next r
@@ -104,6 +106,8 @@ Partial Public Class frmMain
         Catch ex As Exception
 
             MsgBox(ex.Message)
+            If fs_out IsNot Nothing Then fs_out.Close()
+            Me.Text = msg
 
         End Try
 
@@ -298,9 +302,11 @@ Partial Public Class frmMain
                                             CType(getControlFromName(frmExtras, "txtUpDnRegLSBn" & myLoopCnt), NumericUpDown).Value = CInt(RegVal2D(RegisterAddr, 0))
                                         Else
                                             ' In two-byte mode, column 0 goes to the MSB box and
-                                            ' column 1 to the LSB box.
+                                            ' column 1 to the LSB box. The MSB box's handler stores
+                                            ' into column 1, so the LSB is taken first.
+                                            Dim lsb As Integer = RegVal2D(RegisterAddr, 1)
                                             CType(getControlFromName(frmExtras, "txtUpDnRegMSBn" & myLoopCnt), NumericUpDown).Value = CInt(RegVal2D(RegisterAddr, 0))
-                                            CType(getControlFromName(frmExtras, "txtUpDnRegLSBn" & myLoopCnt), NumericUpDown).Value = CInt(RegVal2D(RegisterAddr, 1))
+                                            CType(getControlFromName(frmExtras, "txtUpDnRegLSBn" & myLoopCnt), NumericUpDown).Value = lsb
                                         End If
 
                                     Next myLoopCnt
@@ -342,6 +348,9 @@ Partial Public Class frmMain
         Catch ex As Exception
 
             MsgBox(ex.Message & DirectCast(vbCrLf & ex.Source & vbCrLf & ex.StackTrace, String))
+            If fs_in IsNot Nothing Then fs_in.Close()
+            Me.Text = msg
+            preventInputPause = False
 
         End Try
 

@@ -358,6 +358,7 @@ Partial Public Class frmMain
             CType(getControlFromName(Me, "INTFLGMASKREG13_" & n), CheckBox).Text = "No Mask"
         End If
         Reg0x013_ByteVal = Regaddress013set()
+        RegVal2D(19, 0) = Regaddress013set()
     End Sub
 
     Public Function Regaddress013set() As Object
@@ -512,7 +513,7 @@ Partial Public Class frmMain
         ' even when the user declines and the write is skipped. The prompt appears only while
         ' preventMsgBox is False; with it True, a value below VSETdecmin9123 is written without
         ' asking.
-        If isEngineeringMode = False And variant_9123 = 1 Or variant_9123A = 1 Then
+        If isEngineeringMode = False And (variant_9123 = 1 Or variant_9123A = 1) Then
             If RegisterVariable < VSETdecmin9123 Then
                 If preventMsgBox = False Then
                     Dim msgresp As MsgBoxResult = myMsgBox("Attempting to write a VSET value below" & vbCrLf & _
@@ -601,6 +602,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub BGCFGReg16_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BGCFGReg16_4.CheckedChanged, BGCFGReg16_5.CheckedChanged
         Reg0x016_ByteVal = Regaddress016set()
+        RegVal2D(22, 0) = Regaddress016set()
     End Sub
     Public Function Regaddress016set() As Object
         Dim regvar As Byte

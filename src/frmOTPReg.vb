@@ -127,6 +127,7 @@ Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handle
                 Dim arrLine As ArrayList
 
                 line = File.ReadAllLines(openFileDialog1.FileName)
+                currentFile.Close()
                 arrLine = New ArrayList
                 For i As Integer = 0 To line.GetUpperBound(0)
                     arrLine.Add(line(i))

@@ -297,8 +297,8 @@ Module modGlobalSub
 
         ' Make sure the argument is 2 bytes.
         hex_string = hex_value.PadLeft(PadSize, "0")
-        MsgBox(hex_string)
-        MsgBox(PadSize)
+        'MsgBox(hex_string)
+        'MsgBox(PadSize)
 
         ' Convert each hex digit into 4 bits of binary.
         HexToBinary = ""

@@ -53,7 +53,7 @@ Module modSupport
         lControlIndex = 0
         sName = sender.Name
         i = sName.Length
-        Do
+        Do While i > 0
             If Not IsNumeric(sName.Substring(i - 1, 1)) Then
                 Exit Do
             End If

@@ -85,10 +85,11 @@ Public Class BitwiseFormTests
         Dim x As frmExtras = OpenExtras()
         SetChipRegister(&H95, 0)
         Run(Sub()
+                x.txtI2Ctestaddr.Text = "2A"
                 Click(x.btnEnREAregspace)
                 Click(x.btnTestModeAccess0)
             End Sub)
-        Assert.Equal({2, &HE5, &H30}, {ChipRegister(&H95), ChipRegister(&HF), ChipRegister(&H14)})
+        Assert.Equal({2, &HE5, &H54}, {ChipRegister(&H95), ChipRegister(&HF), ChipRegister(&H14)})
         Assert.Equal("Test Mode Enabled", UiGet(Function() x.lblInTestMode.Text))
         Run(Sub() Click(x.btnTestModeAccess1))
         Assert.Equal(&H31, ChipRegister(&H14))
@@ -215,6 +216,9 @@ Public Class BitwiseFormTests
         Dim path As String = TempFile({"0000", "0000", "0000", "0534"})
         Run(Sub() Click(x.mnuOpen), files:={path})
         Assert.Equal("5 52", UiGet(Function() Find(Of NumericUpDown)(x, "txtUpDnRegMSBn0").Value & " " & Find(Of NumericUpDown)(x, "txtUpDnRegLSBn0").Value))
+        Dim saved As String = TempFile()
+        Run(Sub() Click(x.mnuSave), files:={saved})
+        Assert.Equal("0534", IO.File.ReadAllLines(saved)(3))
     End Sub
 
     <Fact>

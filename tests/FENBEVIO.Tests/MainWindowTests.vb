@@ -181,6 +181,11 @@ Public Class MainWindowTests
         Assert.Equal({"File Load completed", "Write All completed."}, Run(Sub() Click(f.mnuFileOpen), files:={TempFile(image)}))
         Assert.Equal(&H64, ChipRegister(&H11))
         Assert.Equal(&HA3, ChipRegister(&H17))
+
+        Dim title As String = UiGet(Function() f.Text)
+        Assert.StartsWith("Could not find any recognizable digits.", Run(Sub() Click(f.mnuFileOpen), files:={TempFile({"00", "zz"})}).Single())
+        Assert.Equal(title, UiGet(Function() f.Text))
+        Assert.False(preventInputPause)
     End Sub
 
     <Fact>

@@ -59,8 +59,19 @@ Public Class OtpTests
                 Click(Label(x, "lblRegBit2601"))
                 Click(Label(x, "lblRegBit2606"))
             End Sub)
-        Dim boxes As List(Of String) = Run(Sub() Click(x.WRITEALLOTP), answers:={DialogResult.Yes})
+        Dim recorder As BridgeRecorder = BridgeRecorder.Attach()
+        Dim boxes As List(Of String)
+        Try
+            boxes = Run(Sub() Click(x.WRITEALLOTP), answers:={DialogResult.Yes})
+        Finally
+            recorder.Detach()
+        End Try
         Assert.Equal("OTP successful", boxes.Last())
+        ' Each bit's burn command (&H80 Or row 10 into register 8) is followed by a poll of register 8.
+        Dim calls As List(Of String) = recorder.Calls
+        Dim burns As List(Of Integer) = Enumerable.Range(0, calls.Count - 1).Where(Function(k) calls(k).StartsWith("isilhid_writeI2C(48, 1, 1, {138,")).ToList()
+        Assert.Equal(2, burns.Count)
+        Assert.All(burns, Sub(k) Assert.Matches("^isilhid_readI2C\(48, 1, 1, .*\{8\}, False\)$", calls(k + 1)))
         Assert.Equal(before Or &H42, ChipOtp(&H1A))
         Dim otp As frmOTPReg = OtpForm()
         Assert.Equal("0x" & Hex(before Or &H42), UiGet(Function() Label(otp, "OTPVALREADlbl26").Text))
