@@ -85,11 +85,10 @@ Public Class BitwiseFormTests
         Dim x As frmExtras = OpenExtras()
         SetChipRegister(&H95, 0)
         Run(Sub()
-                x.txtI2Ctestaddr.Text = "2A"
                 Click(x.btnEnREAregspace)
                 Click(x.btnTestModeAccess0)
             End Sub)
-        Assert.Equal({2, &HE5, &H54}, {ChipRegister(&H95), ChipRegister(&HF), ChipRegister(&H14)})
+        Assert.Equal({2, &HE5, &H30}, {ChipRegister(&H95), ChipRegister(&HF), ChipRegister(&H14)})
         Assert.Equal("Test Mode Enabled", UiGet(Function() x.lblInTestMode.Text))
         Run(Sub() Click(x.btnTestModeAccess1))
         Assert.Equal(&H31, ChipRegister(&H14))
