@@ -1,4 +1,4 @@
-Imports Isil.HID
+Imports isilhid
 Imports System.Math
 Partial Public Class frmMain
     ''' <summary>

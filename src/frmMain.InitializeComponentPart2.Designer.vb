@@ -1,4 +1,4 @@
-Imports ISILHIDLib
+Imports isilhid
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
