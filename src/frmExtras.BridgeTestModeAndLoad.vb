@@ -383,13 +383,7 @@ Partial Public Class frmExtras
         Return Num = "" Or Not IsNumeric(Num)
     End Function
     Private Sub btnUpdateTestAddr_Click(sender As System.Object, e As System.EventArgs) Handles btnUpdateTestAddr.Click
-        Dim DevAddr As Byte = I2Ctestaddress
-        Dim DevAddrW8 As Byte = DevAddr * 2 Or 0
         I2Ctestaddress = Val("&H" & txtI2Ctestaddr.Text)
-        Dim RegAddrCnt As Byte
-        Dim DataCnt As Byte
-        Dim WriteData As Integer()
-        Dim WriteAddr As Integer()
     End Sub
     Private Sub btnIOPAGEset_Click(sender As System.Object, e As System.EventArgs) Handles btnIOPAGEset.Click
         ' The page number is the combo position, so the item order must match the page numbers.

@@ -3,7 +3,7 @@ Partial Public Class frmExtras
 
     Private Sub btnReadWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles btnReadWord.Click
-        Dim HIDaddr, RWbit As Byte
+        Dim HIDaddr As Byte
         Dim txLen As Byte = 1
         Dim rxLen As Byte
         ' The names are crossed here. rxBuf holds the register address that is sent, and txBuf

@@ -534,7 +534,6 @@ Partial Public Class frmMain
     End Sub
     Function Regaddress011set() As Object 'Byte
         Dim regvar As Byte
-        Dim n As Short
         Dim m As UInt16
 
         regvar = 0

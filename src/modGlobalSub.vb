@@ -256,9 +256,6 @@ Module modGlobalSub
     ''' Shows a Yes/No box rather than taking input. Yes returns 1 and every other result returns 0.
     ''' </summary>
     Public Function CALLISILINPUTBOX(ByVal Msg As String) As UInt16
-        Dim MyTitle As String = "Elmerex"
-        Dim MyText As String
-        Dim PASSWDasUINT16 As UInt16
         Dim msgresult As MsgBoxResult = MsgBox(Msg, MsgBoxStyle.YesNo)
         Select Case msgresult
             Case MsgBoxResult.Yes
@@ -697,15 +694,9 @@ Module modGlobalSub
     ''' and a zero field gives "0x0".
     ''' </summary>
     Public Function ToHexadecimal(ByVal number_received As Integer, ByVal place_shift As Integer, ByVal number_of_interested_bits As Integer) As String
-        Dim hexval As Integer
-        Dim ConversionString As String = String.Empty
-        Dim ConversionValue As Int32
-
         Dim ConversionPlace As Integer = (number_received >> place_shift) And (Math.Pow(2, number_of_interested_bits) - 1)
 
-        Dim myhex As String
-        myhex = "0x"
-        ToHexadecimal = myhex & Hex(ConversionPlace)
+        ToHexadecimal = "0x" & Hex(ConversionPlace)
 
     End Function
 
@@ -713,16 +704,7 @@ Module modGlobalSub
     ''' With no As clause, the MsgBoxResult comes back as Object.
     ''' </summary>
     Public Function myMsgBox(ByVal boxMessage As String, ByVal boxTitle As String, ByVal boxStyle As MsgBoxStyle)
-        Dim MyText As String = boxMessage
-        Dim MyTitle As String
-        Dim MyStyle As MsgBoxStyle
-
-        Dim MsgResult As MsgBoxResult
-
-        MyStyle = boxStyle
-        MyTitle = boxTitle
-        MsgResult = MsgBox(MyText, MyStyle, MyTitle)
-        Return MsgResult
+        Return MsgBox(boxMessage, boxStyle, boxTitle)
     End Function
 
 
@@ -730,9 +712,6 @@ Module modGlobalSub
     ''' Same behaviour as CALLISILINPUTBOX: 1 for Yes, 0 otherwise.
     ''' </summary>
     Public Function CALLISILINPUTBOXinmodglobal(ByVal Msg As String) As UInt16
-        Dim MyTitle As String = "Elmerex"
-        Dim MyText As String
-        Dim PASSWDasUINT16 As UInt16
         Dim msgresult As MsgBoxResult = MsgBox(Msg, MsgBoxStyle.YesNo)
         Select Case msgresult
             Case MsgBoxResult.Yes
