@@ -57,7 +57,7 @@ Partial Class frmMain
     Friend WithEvents txtUpDnManual As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents txtManualI2Caddr As System.Windows.Forms.TextBox
-    Friend WithEvents btnRead20496 As System.Windows.Forms.Button
+    Friend WithEvents btnManualRead As System.Windows.Forms.Button
     Friend WithEvents btnManualWrite0 As System.Windows.Forms.Button
 
 End Class

@@ -171,12 +171,10 @@ Partial Public Class frmMain
         mywhichbutton = getControlIndex(sender) 'determine which button is clicked (READ button or WRITE button)
         Dim i2cslaveaddr As Byte
         Dim i2cwprotect As Byte
-        Dim Frequencytothebus() As Integer
-        Dim BitOrderWrite() As Integer
         Dim BitsTosend As Integer
         Dim offset As Integer
         Dim bit16_or_not As Boolean
-        Dim mytotalbytes As Integer
+        Dim i2cregaddr As Integer
 
         '-Init
         i2cslaveaddr = &H0
@@ -200,15 +198,14 @@ Partial Public Class frmMain
                 MsgBox("Please enter a valid register address")
                 Exit Sub
             End If
-            ' mytotalbytes carries the register address parsed from txtManualRegaddr as hex.
-            mytotalbytes = Val("&H" & txtManualRegaddr.Text)
+            i2cregaddr = Val("&H" & txtManualRegaddr.Text)
             '1.2.3.if user DON'T enable WP feature, assuming no third-party logic-based WP added at PCB-design level
             offset = 0
             ' Only the low byte of the 12-bit editor is sent, for example 0x1A5 is written as
             ' 0xA5.
             BitsTosend = Convert.ToInt32(txtUpDnManual.Value) And &HFF
             If cboInterfaceSel.SelectedIndex = 0 Then
-                WriteI2C(i2cslaveaddr, 0, 0, mytotalbytes, offset, BitsTosend)
+                WriteI2C(i2cslaveaddr, 0, 0, i2cregaddr, offset, BitsTosend)
             ElseIf cboInterfaceSel.SelectedIndex = 1 Then
 
             End If
@@ -235,18 +232,18 @@ Partial Public Class frmMain
                 MsgBox("Please enter a valid register address")
                 Exit Sub
             End If
-            mytotalbytes = Val("&H" & txtManualRegaddr.Text)
+            i2cregaddr = Val("&H" & txtManualRegaddr.Text)
             offset = 0
             BitsTosend = Convert.ToInt32(txtUpDnManual.Value) And &HFF
             ' With write-protect enabled the write always goes through WriteI2C, whatever
             ' interface is selected.
-            WriteI2C(i2cslaveaddr, i2cwprotect, 0, mytotalbytes, offset, BitsTosend, True, True, True, bit16_or_not)
+            WriteI2C(i2cslaveaddr, i2cwprotect, 0, i2cregaddr, offset, BitsTosend, True, True, True, bit16_or_not)
         End If
     End Sub
 
-    Public Sub btnManualRead_Click(sender As Object, e As EventArgs) Handles btnRead20496.Click
+    Public Sub btnManualRead_Click(sender As Object, e As EventArgs) Handles btnManualRead.Click
         Dim i2cslaveaddr As Byte
-        Dim mytotalbytes As Integer
+        Dim i2cregaddr As Integer
 
         '-Init
         Dim data_bytes() As Byte
@@ -268,9 +265,9 @@ Partial Public Class frmMain
             MsgBox("Please enter a valid register address")
             Exit Sub
         End If
-        mytotalbytes = Val("&H" & txtManualRegaddr.Text)
+        i2cregaddr = Val("&H" & txtManualRegaddr.Text)
         If cboInterfaceSel.SelectedIndex = 0 Then
-            data_bytes = ReadI2C(i2cslaveaddr, 0, mytotalbytes)
+            data_bytes = ReadI2C(i2cslaveaddr, 0, i2cregaddr)
             ' Only byte 0 of the reply is displayed, and it must fit the control's range.
             txtUpDnManual.Value = data_bytes(0)
             Sleep(10) 'in milliseconds
@@ -376,14 +373,9 @@ Partial Public Class frmMain
     End Sub
     Sub EnterTestMode(myindex As Integer)
         Dim mytypeofaccess As Integer = myindex
-        Dim i2cslaveaddr As Byte
-        Dim i2cwprotect As Byte
-        Dim Frequencytothebus() As Integer
-        Dim BitOrderWrite() As Integer
 
         '-Init
         Dim data_bytes(1) As Byte
-        Dim temp As Byte
         Dim reg As Integer
         If mytypeofaccess = 0 Then
             'HYMN(TM) MSB
@@ -421,13 +413,10 @@ Partial Public Class frmMain
     End Sub
     Sub RegDump()
         Dim i As Integer
-        Dim ArraySize As Long
 
         ' Clearing first keeps values from an earlier dump out of this one. Only column 0 is
         ' filled, one byte per register for 0x00 to 0xFF, with 5 ms between reads.
         Array.Clear(dumpRegVal2D, 0, dumpRegVal2D.Length)
-        Dim temp As New [Object]
-        Dim loopend As Boolean = False
         Try
             For i = 0 To &HFF Step 1
                 If isHIDconnected = True Then
@@ -466,24 +455,7 @@ Escape:
     Sub btnSearchAllSlaveAddr0_Click(sender As Object, e As EventArgs) Handles btnSearchAllSlaveAddr0.Click
         preventMsgBox = False
         Dim i2cslaveaddr As Byte
-        Dim temp As Byte
-        Dim howmanybytes As Byte
-        Dim Frequencytothebus() As Integer
-        Dim BitOrderWrite() As Integer
-        Dim reg_addr As Integer
         '-Init
-        Dim addr_bytes() As Integer
-        ReDim Frequencytothebus(0)
-        ReDim BitOrderWrite(0)
-        ReDim addr_bytes(0)
-        addr_bytes(0) = 0
-
-        howmanybytes = 1
-        ReDim Frequencytothebus(howmanybytes - 1)
-        Frequencytothebus(0) = 2
-        howmanybytes = 1
-        ReDim BitOrderWrite(howmanybytes - 1)
-        BitOrderWrite(0) = 0
         Dim data_bytes() As Byte
         Dim replystring As String = ""
         Dim leftToRight As Integer
@@ -508,7 +480,6 @@ Escape:
                 i2cslaveaddr = i
                 'reg address
                 For k As Integer = CInt(numUpDnSlaveAddrSweep2.Value) To CInt(numUpDnSlaveAddrSweep3.Value) Step upDown
-                    reg_addr = k
                     data_bytes = ReadI2C(i2cslaveaddr, 0, k, 0, 1, False, False, True)
                 Next
                 ' Status is tested only after the whole register loop, so an address is listed as

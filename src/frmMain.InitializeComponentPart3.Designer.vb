@@ -1098,7 +1098,7 @@ Partial Public Class frmMain
         Me.manualbox.Controls.Add(Me.txtUpDnManual)
         Me.manualbox.Controls.Add(Me.Label13)
         Me.manualbox.Controls.Add(Me.txtManualI2Caddr)
-        Me.manualbox.Controls.Add(Me.btnRead20496)
+        Me.manualbox.Controls.Add(Me.btnManualRead)
         Me.manualbox.Controls.Add(Me.btnManualWrite0)
         Me.manualbox.Controls.Add(Me.btnBit0)
         Me.manualbox.Controls.Add(Me.btnBit1)
@@ -1271,14 +1271,14 @@ Partial Public Class frmMain
         Me.txtManualI2Caddr.Text = "18"
         Me.txtManualI2Caddr.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'btnRead20496
+        'btnManualRead
         '
-        Me.btnRead20496.Location = New System.Drawing.Point(301, 90)
-        Me.btnRead20496.Name = "btnRead20496"
-        Me.btnRead20496.Size = New System.Drawing.Size(104, 20)
-        Me.btnRead20496.TabIndex = 23
-        Me.btnRead20496.Text = "READ"
-        Me.btnRead20496.UseVisualStyleBackColor = True
+        Me.btnManualRead.Location = New System.Drawing.Point(301, 90)
+        Me.btnManualRead.Name = "btnManualRead"
+        Me.btnManualRead.Size = New System.Drawing.Size(104, 20)
+        Me.btnManualRead.TabIndex = 23
+        Me.btnManualRead.Text = "READ"
+        Me.btnManualRead.UseVisualStyleBackColor = True
         '
         'btnManualWrite0
         '

@@ -636,7 +636,7 @@ Partial Class frmMain
         Me.TabPage99.Controls.Add(Me.GroupBox29)
         Me.TabPage99.Controls.Add(Me.GroupBox30)
         Me.TabPage99.Controls.Add(Me.btnTestTrimForm)
-        Me.TabPage99.Controls.Add(Me.Button2)
+        Me.TabPage99.Controls.Add(Me.btnEmulationMode)
         Me.TabPage99.Controls.Add(Me.txtI2Ctestaddr1)
         Me.TabPage99.Controls.Add(Me.lblDeviceAddr)
         Me.TabPage99.Location = New System.Drawing.Point(4, 22)
@@ -1003,16 +1003,16 @@ Partial Class frmMain
         Me.ToolTip1.SetToolTip(Me.btnTestTrimForm, "Click this to access bitwise registers")
         Me.btnTestTrimForm.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnEmulationMode
         '
-        Me.Button2.Location = New System.Drawing.Point(1181, 266)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(90, 51)
-        Me.Button2.TabIndex = 146
-        Me.Button2.Text = "ENTER EMULATION MODE" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
-        Me.ToolTip1.SetToolTip(Me.Button2, "ENTER EMULATION MODE" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Sets Vout to 3.3V" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Sets I2C_CFG [" &
+        Me.btnEmulationMode.Location = New System.Drawing.Point(1181, 266)
+        Me.btnEmulationMode.Name = "btnEmulationMode"
+        Me.btnEmulationMode.Size = New System.Drawing.Size(90, 51)
+        Me.btnEmulationMode.TabIndex = 146
+        Me.btnEmulationMode.Text = "ENTER EMULATION MODE" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.ToolTip1.SetToolTip(Me.btnEmulationMode, "ENTER EMULATION MODE" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Sets Vout to 3.3V" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Sets I2C_CFG [" &
         "7]" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Sets CONV_CFG [7]" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Sets MSC_CFG [7]")
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnEmulationMode.UseVisualStyleBackColor = True
         '
         'txtI2Ctestaddr1
         '

@@ -41,7 +41,7 @@ Partial Class frmMain
     Friend WithEvents WriteAll As System.Windows.Forms.Button
     Friend WithEvents txtI2Ctestaddr1 As System.Windows.Forms.TextBox
     Friend WithEvents lblDeviceAddr As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnEmulationMode As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents WOCTRIMReg18_77 As System.Windows.Forms.ComboBox
     Friend WithEvents Label94 As System.Windows.Forms.Label

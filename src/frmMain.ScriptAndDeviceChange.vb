@@ -265,11 +265,10 @@ EndScript:
     ''' Register 17 is written with a fixed 132 (&amp;H84), so its read value is not used. Registers
     ''' 20, 18 and 5 are each read first and then written back with only bit 7 (&amp;H80) forced on.
     ''' </summary>
-    Private Sub Button2_Click_2(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub btnEmulationMode_Click(sender As Object, e As EventArgs) Handles btnEmulationMode.Click
         Dim regAddress As UShort
         Dim DataToWrite As Byte
         Dim reg As Integer
-        regAddress = 20
         regAddress = 17
         READ_REGISTER_BUTTON_EMULATE(regAddress)
         DataToWrite = 132

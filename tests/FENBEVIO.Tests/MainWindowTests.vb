@@ -213,7 +213,7 @@ Public Class MainWindowTests
             End Sub)
         Assert.Equal(&H89, ChipRegister(&H1A))
         SetChipRegister(&H1A, &H3C)
-        Run(Sub() Click(f.btnRead20496))
+        Run(Sub() Click(f.btnManualRead))
         Assert.Equal(&H3C, UiGet(Function() CInt(f.txtUpDnManual.Value)))
     End Sub
 
@@ -278,7 +278,7 @@ Public Class MainWindowTests
         SetChipRegister(&H14, &H1)
         SetChipRegister(&H12, &H2)
         SetChipRegister(&H5, &H3)
-        Run(Sub() Click(f.Button2))
+        Run(Sub() Click(f.btnEmulationMode))
         Assert.Equal({&H84, &H81, &H82, &H83}, {ChipRegister(&H11), ChipRegister(&H14), ChipRegister(&H12), ChipRegister(&H5)})
     End Sub
 
