@@ -6,9 +6,7 @@ Partial Public Class frmExtras
         Dim HIDaddr As Byte
         Dim txLen As Byte = 1
         Dim rxLen As Byte
-        ' The names are crossed here. rxBuf holds the register address that is sent, and txBuf
-        ' receives the data read back.
-        Dim rxBuf(txLen - 1) As Integer
+        Dim txBuf(txLen - 1) As Integer
         Dim I2Caddr As Byte
         If txtManAddr.Text <> vbNullString Then
             I2Caddr = Val("&H" + txtManAddr.Text)
@@ -24,29 +22,29 @@ Partial Public Class frmExtras
         Else
             rxLen = 2
         End If
-        ' txBuf gets rxLen + 1 slots. Only the first one or two are filled by the read.
-        Dim txBuf(rxLen) As Integer
+        ' rxBuf gets rxLen + 1 slots. Only the first one or two are filled by the read.
+        Dim rxBuf(rxLen) As Integer
         If txtUpDnManualAddr.Text = vbNullString Then
             MsgBox("Please enter a valid register address")
             Exit Sub
         End If
-        rxBuf(0) = Convert.ToInt32(txtUpDnManualAddr.Value)
-        status = HID.isilhid_readI2C(HIDaddr, rxLen, txLen, txBuf, rxBuf, False)
+        txBuf(0) = Convert.ToInt32(txtUpDnManualAddr.Value)
+        status = HID.isilhid_readI2C(HIDaddr, rxLen, txLen, rxBuf, txBuf, False)
         If status <> 0 Then
             ' On a failed read, &HFFFF is logged in place of data.
-            listboxobject.setvalues(status, rxBuf(0), &HFFFF, 1, SPIaddress, I2Caddr, frmMain.cboInterfaceSel.SelectedIndex)
+            listboxobject.setvalues(status, txBuf(0), &HFFFF, 1, SPIaddress, I2Caddr, frmMain.cboInterfaceSel.SelectedIndex)
             HandleStatus()
             Exit Sub
         End If
         If TwoByteWrite = False Then
             txtUpDnManualMSB.Value = 0
-            txtUpDnManualLSB.Value = txBuf(0)
-            listboxobject.setvalues(status, rxBuf(0), txBuf(0), 1, SPIaddress, I2Caddr, frmMain.cboInterfaceSel.SelectedIndex)
+            txtUpDnManualLSB.Value = rxBuf(0)
+            listboxobject.setvalues(status, txBuf(0), rxBuf(0), 1, SPIaddress, I2Caddr, frmMain.cboInterfaceSel.SelectedIndex)
         Else
-            txtUpDnManualMSB.Value = txBuf(0)
-            txtUpDnManualLSB.Value = txBuf(1)
+            txtUpDnManualMSB.Value = rxBuf(0)
+            txtUpDnManualLSB.Value = rxBuf(1)
             ' The first byte read is the MSB. For example, 0x12 then 0x34 gives 0x1234 = 4660.
-            listboxobject.setvalues(status, rxBuf(0), txBuf(0) * 256 + txBuf(1), 1, SPIaddress, I2Caddr, frmMain.cboInterfaceSel.SelectedIndex)
+            listboxobject.setvalues(status, txBuf(0), rxBuf(0) * 256 + rxBuf(1), 1, SPIaddress, I2Caddr, frmMain.cboInterfaceSel.SelectedIndex)
         End If
         Sleep(10)
     End Sub
