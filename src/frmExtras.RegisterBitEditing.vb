@@ -343,8 +343,8 @@ Partial Public Class frmExtras
         Try
 
 
-            Dim thisaddr, Repeatstart, mgmtbyte As Byte ' 
-            Dim lengthToWrite, lenToRead As Byte
+            Dim thisaddr, SlaveAddr8, mgmtbyte As Byte ' 
+            Dim NumAddrBytes, NumBytes As Byte
             Dim RegAddr() As Integer
             Dim DataVal() As Integer
             If Not UseBit14 Then
@@ -357,34 +357,31 @@ Partial Public Class frmExtras
             thisaddr = I2Ctestaddress
             ' Shifting the 7-bit address left one place leaves the read/write bit at 0 for a
             ' write, so &H5A becomes &HB4. An address above 127 would overflow the Byte.
-            Repeatstart = ((thisaddr * 2) Or 0)
-            lengthToWrite = 1
-            ReDim RegAddr(lengthToWrite - 1)
+            SlaveAddr8 = ((thisaddr * 2) Or 0)
+            NumAddrBytes = 1
+            ReDim RegAddr(NumAddrBytes - 1)
             RegAddr(0) = (regVal And 255)
             If Not WriteTwoByte Then
-                lenToRead = 1
+                NumBytes = 1
             Else
-                lenToRead = 2
+                NumBytes = 2
             End If
-            ' ReDim takes an upper bound, so DataVal has one more element than the lenToRead data
+            ' ReDim takes an upper bound, so DataVal has one more element than the NumBytes data
             ' bytes passed to the adapter.
-            ReDim DataVal(lenToRead)
+            ReDim DataVal(NumBytes)
             If Not WriteTwoByte Then
                 DataVal(0) = wordLSB
             Else
                 DataVal(0) = wordMSB Or mgmtbyte
                 DataVal(1) = wordLSB
             End If
-            ' Here lenToRead counts the data bytes to write, and lengthToWrite counts the register
-            ' address bytes.
-            status = HID.isilhid_writeI2C(Repeatstart, lenToRead, lengthToWrite, DataVal, RegAddr, False)
-            Dim regtoprint = regVal
+            status = HID.isilhid_writeI2C(SlaveAddr8, NumBytes, NumAddrBytes, DataVal, RegAddr, False)
             If WriteTwoByte Then
                 ' The log shows MSB * 256 + LSB with the management bit included, so &H40 and &H12
                 ' log as &H4012.
-                listboxobject.setvalues(status, regtoprint, (DataVal(0) * 256) + DataVal(1), 0, SPIaddress, thisaddr, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, regVal, (DataVal(0) * 256) + DataVal(1), 0, SPIaddress, thisaddr, frmMain.cboInterfaceSel.SelectedIndex)
             ElseIf Not WriteTwoByte Then
-                listboxobject.setvalues(status, regtoprint, DataVal(0), 0, SPIaddress, thisaddr, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, regVal, DataVal(0), 0, SPIaddress, thisaddr, frmMain.cboInterfaceSel.SelectedIndex)
             End If
             ' Status 0 passes, and status 1 passes only when IgnoreNack is set. Any other status
             ' is handled and skips the delay after the write.
@@ -461,26 +458,26 @@ Partial Public Class frmExtras
     Private Function ReadReg(ByVal regVal As Integer, ByVal WriteTwoByte As Boolean)
         Try
 
-            Dim thisaddr, Repeatstart As Byte ' 
-            Dim lengthtoRead, lenToRead As Byte
+            Dim thisaddr, SlaveAddr8 As Byte ' 
+            Dim NumAddrBytes, NumBytes As Byte
             Dim RegAddr() As Integer
             Dim DataVal() As Integer
             Dim ReadValues(1) As Byte
 
             thisaddr = I2Ctestaddress
-            Repeatstart = ((thisaddr * 2) Or 0)
-            lengthtoRead = 1
-            ReDim RegAddr(lengthtoRead - 1)
+            SlaveAddr8 = ((thisaddr * 2) Or 0)
+            NumAddrBytes = 1
+            ReDim RegAddr(NumAddrBytes - 1)
             RegAddr(0) = regVal And 255
 
             If Not WriteTwoByte Then
-                lenToRead = 1 ' Then
+                NumBytes = 1 ' Then
             Else
-                lenToRead = 2
+                NumBytes = 2
             End If
-            ReDim DataVal(lenToRead)
-            Dim ReadVal(lenToRead - 1) As Byte
-            status = HID.isilhid_readI2C(Repeatstart, lenToRead, lengthtoRead, DataVal, RegAddr, False)
+            ReDim DataVal(NumBytes)
+            Dim ReadVal(NumBytes - 1) As Byte
+            status = HID.isilhid_readI2C(SlaveAddr8, NumBytes, NumAddrBytes, DataVal, RegAddr, False)
             If status = 0 Then
             Else
                 listboxobject.setvalues(status, regVal, 65535, 1, SPIaddress, thisaddr, frmMain.cboInterfaceSel.SelectedIndex)
@@ -556,19 +553,19 @@ Partial Public Class frmExtras
 
     End Sub
     Private Sub btnWriteWord_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnWriteWord.Click
-        Dim thisAddr, DataAddr As Byte
+        Dim thisAddr, SlaveAddr8 As Byte
         Dim DataVal() As Integer
         Dim RegAddr() As Integer
-        Dim lengthToWrite, lenToRead As Byte
+        Dim NumAddrBytes, NumBytes As Byte
         If txtManAddr.Text <> "" Then
             thisAddr = Val("&H" & txtManAddr.Text)
         Else
             MsgBox("Enter a valid I2C address")
             Exit Sub
         End If
-        DataAddr = (thisAddr * 2) Or 0
-        lengthToWrite = 1
-        ReDim RegAddr(lengthToWrite - 1)
+        SlaveAddr8 = (thisAddr * 2) Or 0
+        NumAddrBytes = 1
+        ReDim RegAddr(NumAddrBytes - 1)
         If txtUpDnManualAddr.Text = "" Then
             MsgBox("Please enter a valid register address")
             Exit Sub
@@ -577,23 +574,22 @@ Partial Public Class frmExtras
             ' bit.
             RegAddr(0) = CInt(txtUpDnManualAddr.Value) 'no mgmt bit
             If Not TwoByteWrite Then 'mod15
-                lenToRead = 1
+                NumBytes = 1
             Else '
-                lenToRead = 2
+                NumBytes = 2
             End If
-            ReDim DataVal(lenToRead)
+            ReDim DataVal(NumBytes)
             If Not TwoByteWrite Then 'mod15
                 DataVal(0) = CInt(txtUpDnManualLSB.Value)
             Else
                 DataVal(0) = CInt(txtUpDnManualMSB.Value)
                 DataVal(1) = CInt(txtUpDnManualLSB.Value)
             End If
-            status = HID.isilhid_writeI2C(DataAddr, lenToRead, lengthToWrite, DataVal, RegAddr, False)
-            Dim regtoprint = RegAddr(0)
+            status = HID.isilhid_writeI2C(SlaveAddr8, NumBytes, NumAddrBytes, DataVal, RegAddr, False)
             If TwoByteWrite Then
-                listboxobject.setvalues(status, regtoprint, (DataVal(0) * 256) + DataVal(1), 0, SPIaddress, thisAddr, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, RegAddr(0), (DataVal(0) * 256) + DataVal(1), 0, SPIaddress, thisAddr, frmMain.cboInterfaceSel.SelectedIndex)
             ElseIf Not TwoByteWrite Then
-                listboxobject.setvalues(status, regtoprint, DataVal(0), 0, SPIaddress, thisAddr, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, RegAddr(0), DataVal(0), 0, SPIaddress, thisAddr, frmMain.cboInterfaceSel.SelectedIndex)
             End If
             If status = 0 Then
 
