@@ -220,13 +220,13 @@ cboDeviceAddr1.SelectedIndexChanged
         Dim I2Caddrequestdisplay As Byte
         Dim I2Caddrequest As Byte
         Dim numbyteswrite As Byte
-        Dim numbytesrequestarray As Byte
+        Dim numaddrbytes As Byte
         Dim data() As Integer
-        Dim numbytesreturned() As Integer
+        Dim regaddr() As Integer
 
-        numbytesrequestarray = 1
-        ReDim numbytesreturned(numbytesrequestarray - 1)
-        numbytesreturned(0) = 2
+        numaddrbytes = 1
+        ReDim regaddr(numaddrbytes - 1)
+        regaddr(0) = 2
 
         numbyteswrite = 1
         ReDim data(numbyteswrite - 1)
@@ -242,10 +242,9 @@ cboDeviceAddr1.SelectedIndexChanged
                 ' Sends one byte of 0 to each address. The first address that answers with status
                 ' 0 ends the scan, so with several devices on the bus only the lowest one is
                 ' found.
-                status = HID.isilhid_writeI2C(I2Caddrequest, numbyteswrite, numbytesrequestarray, data, numbytesreturned, False)
+                status = HID.isilhid_writeI2C(I2Caddrequest, numbyteswrite, numaddrbytes, data, regaddr, False)
 
-                Dim numbyteswriteReturned As Integer = numbytesreturned(0)
-                listboxobject.setvalues(CInt(status), numbyteswriteReturned, data(0), 0, SPIaddress, I2Caddrequestdisplay, cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(CInt(status), regaddr(0), data(0), 0, SPIaddress, I2Caddrequestdisplay, cboInterfaceSel.SelectedIndex)
 
 
                 If status = 0 Then

@@ -349,8 +349,8 @@ Module modGlobalSub
     ''' </summary>
     Public Sub ICAUTHENTICATION()
 
-        Dim SlaveReadADDR As Byte = &H2
-        Dim I2CDevice_writeData0() As Integer
+        Dim ReadRegAddr As Byte = &H2
+        Dim I2CDevice_writeAddr() As Integer
 
         Dim I2CDevice_readData() As Integer
         Dim Data_Type As Boolean
@@ -360,11 +360,11 @@ Module modGlobalSub
         Dim SlaveAddr As Byte = I2Caddress
         ' Doubling the 7-bit address leaves the R/W bit 0, e.g. &H5A gives &HB4. An address of
         ' &H80 or above does not fit in a Byte after doubling and raises OverflowException.
-        Dim SlaveReadADDR7 As Byte = (SlaveAddr * 2) Or &H0 'shift to left 1 to create 8-bit address
-        Dim NumBytes As Byte = 1
+        Dim SlaveAddr8 As Byte = (SlaveAddr * 2) Or &H0 'shift to left 1 to create 8-bit address
+        Dim NumAddrBytes As Byte = 1
 
-        ReDim I2CDevice_writeData0(NumBytes - 1)
-        I2CDevice_writeData0(0) = SlaveReadADDR
+        ReDim I2CDevice_writeAddr(NumAddrBytes - 1)
+        I2CDevice_writeAddr(0) = ReadRegAddr
         Number = 1
 
         ReDim I2CDevice_readData(Number)
@@ -374,7 +374,7 @@ Module modGlobalSub
 
         ReDim RDwrdata(Number - 1)
 
-        status = HID.isilhid_readI2C(SlaveReadADDR7, Number, NumBytes, I2CDevice_readData, I2CDevice_writeData0, Data_Type)
+        status = HID.isilhid_readI2C(SlaveAddr8, Number, NumAddrBytes, I2CDevice_readData, I2CDevice_writeAddr, Data_Type)
         For x = 0 To Number - 1
             RDwrdata(x) = I2CDevice_readData(x)
 
@@ -397,21 +397,16 @@ Module modGlobalSub
                         Optional ByVal IgnoreNack As Boolean = False,
                         Optional ByVal WRdly As Int32 = 0, Optional ByVal EEdly As Int32 = 30, Optional ByVal TwoByteRegAddr As Boolean = False, Optional preventStatusHandler As Boolean = False)
 
-        Dim TestSlaveAddrNack As Byte
-        Dim SlaveAddrNack As Byte
-        Dim WPSlaveAddrNack As Byte
-        Dim SlaveAddrWR7 As Byte
-        Dim SlaveAddrRD7 As Byte
-        Dim SlaveAddrWPNACK7 As Byte
+        Dim SlaveAddrWR8 As Byte
+        Dim SlaveAddrWPNACK8 As Byte
 
         Dim w_NumBytes As Byte = 1
-        Dim w_NumBytes256 As Byte
+        Dim NumAddrBytes As Byte
         Dim I2CDevice_writeData() As Integer
-        Dim I2CDevice_writeData256() As Integer
+        Dim I2CDevice_writeAddr() As Integer
 
         Dim EEoffset As Byte = 0
 
-        Dim addrval2 As Int32
 
         If UseBit14 Then
             ' &H40 in the high byte is bit 14 of the 16-bit word. It only applies to two-byte
@@ -420,20 +415,19 @@ Module modGlobalSub
         End If
 
         If WPactive = False Then 'WP, loop back writes/reads thru working register addresses
-            SlaveAddrNack = SlaveAddr
-            SlaveAddrWR7 = (SlaveAddrNack * 2) Or &H0 'shift to left 1 to create 8-bit address
+            SlaveAddrWR8 = (SlaveAddr * 2) Or &H0 'shift to left 1 to create 8-bit address
 
             If TwoByteRegAddr Then
-                w_NumBytes256 = 2
-                ReDim I2CDevice_writeData256(w_NumBytes256 - 1)
+                NumAddrBytes = 2
+                ReDim I2CDevice_writeAddr(NumAddrBytes - 1)
                 ' Two-byte register addresses go high byte first, e.g. &H1234 is sent as &H12 then
                 ' &H34.
-                I2CDevice_writeData256(0) = regVal \ 256
-                I2CDevice_writeData256(1) = regVal And &HFF
+                I2CDevice_writeAddr(0) = regVal \ 256
+                I2CDevice_writeAddr(1) = regVal And &HFF
             Else
-                w_NumBytes256 = 1
-                ReDim I2CDevice_writeData256(w_NumBytes256 - 1)
-                I2CDevice_writeData256(0) = regVal
+                NumAddrBytes = 1
+                ReDim I2CDevice_writeAddr(NumAddrBytes - 1)
+                I2CDevice_writeAddr(0) = regVal
             End If
 
             If WriteTwoByte = False Then
@@ -449,16 +443,15 @@ Module modGlobalSub
                 I2CDevice_writeData(1) = wordLSB
             End If
             'mivatra command
-            status = HID.isilhid_writeI2C(SlaveAddrWR7, w_NumBytes, w_NumBytes256, I2CDevice_writeData, I2CDevice_writeData256, False) 'write data to register addresses
-            addrval2 = regVal
+            status = HID.isilhid_writeI2C(SlaveAddrWR8, w_NumBytes, NumAddrBytes, I2CDevice_writeData, I2CDevice_writeAddr, False) 'write data to register addresses
             If WriteTwoByte Then
                 ' The log shows the word as MSB * 256 + LSB, including any bit-14 flag, e.g. &H52,
                 ' &H34 logs &H5234.
-                listboxobject.setvalues(status, addrval2, (I2CDevice_writeData(0) * 256) + I2CDevice_writeData(1),
+                listboxobject.setvalues(status, regVal, (I2CDevice_writeData(0) * 256) + I2CDevice_writeData(1),
                         0, SPIaddress,
                         SlaveAddr, frmMain.cboInterfaceSel.SelectedIndex) 'add command to debugger listbox
             ElseIf WriteTwoByte = False Then
-                listboxobject.setvalues(status, addrval2, I2CDevice_writeData(0),
+                listboxobject.setvalues(status, regVal, I2CDevice_writeData(0),
                         0, SPIaddress,
                         SlaveAddr, frmMain.cboInterfaceSel.SelectedIndex) 'add command to debugger listbox
             End If
@@ -488,15 +481,12 @@ Module modGlobalSub
             Call Sleep(WRdly)
         Else
             'RAS to WP
-            SlaveAddrNack = SlaveAddr
-            WPSlaveAddrNack = WPSlaveAddr
-            SlaveAddrWR7 = (SlaveAddrNack * 2) Or &H0 'shift to left 1 to create 8-bit address
-            SlaveAddrWPNACK7 = (WPSlaveAddrNack * 2) Or &H0 'shift to left 1 to create 8-bit write address
-            SlaveAddrRD7 = (TestSlaveAddrNack * 2) Or &H0
+            SlaveAddrWR8 = (SlaveAddr * 2) Or &H0 'shift to left 1 to create 8-bit address
+            SlaveAddrWPNACK8 = (WPSlaveAddr * 2) Or &H0 'shift to left 1 to create 8-bit write address
 
             'RAS enter the WP function switch
-            w_NumBytes256 = 1
-            ReDim I2CDevice_writeData256(w_NumBytes256 - 1)
+            NumAddrBytes = 1
+            ReDim I2CDevice_writeAddr(NumAddrBytes - 1)
             If WriteTwoByte = False Then
                 w_NumBytes = 1
             Else
@@ -505,7 +495,7 @@ Module modGlobalSub
             ReDim I2CDevice_writeData(w_NumBytes)
             ' The first transfer goes to WPSlaveAddr with register byte &HE2. In two-byte mode it
             ' carries 0 then regVal; in one-byte mode it carries regVal.
-            I2CDevice_writeData256(0) = &HE2
+            I2CDevice_writeAddr(0) = &HE2
             If WriteTwoByte = False Then
                 I2CDevice_writeData(0) = regVal
             Else 'ISL28022 16-bit MSB,LSB access for 16-bit wide registers
@@ -513,7 +503,7 @@ Module modGlobalSub
                 I2CDevice_writeData(1) = regVal
             End If
             'mivatra command
-            status = HID.isilhid_writeI2C(SlaveAddrWPNACK7, w_NumBytes, w_NumBytes256, I2CDevice_writeData, I2CDevice_writeData256, False) 'enter initiate WP function
+            status = HID.isilhid_writeI2C(SlaveAddrWPNACK8, w_NumBytes, NumAddrBytes, I2CDevice_writeData, I2CDevice_writeAddr, False) 'enter initiate WP function
 
             ' A failure is reported but does not stop the second write. IgnoreNack and
             ' preventStatusHandler are not consulted on this path.
@@ -523,7 +513,7 @@ Module modGlobalSub
             End If
 
             'RAS enter the WP function address and data
-            I2CDevice_writeData256(0) = regVal 'address
+            I2CDevice_writeAddr(0) = regVal 'address
             If WriteTwoByte = False Then
                 I2CDevice_writeData(0) = wordLSB 'data
             Else 'ISL28022 16-bit MSB,LSB access for 16-bit wide registers
@@ -531,14 +521,13 @@ Module modGlobalSub
                 I2CDevice_writeData(1) = wordLSB
             End If
             'mivatra command
-            status = HID.isilhid_writeI2C(SlaveAddrWR7, w_NumBytes, w_NumBytes256, I2CDevice_writeData, I2CDevice_writeData256, False) 'write data to register addresses
-            addrval2 = regVal
+            status = HID.isilhid_writeI2C(SlaveAddrWR8, w_NumBytes, NumAddrBytes, I2CDevice_writeData, I2CDevice_writeAddr, False) 'write data to register addresses
             If WriteTwoByte Then
-                listboxobject.setvalues(status, addrval2, (I2CDevice_writeData(0) * 256) + I2CDevice_writeData(1),
+                listboxobject.setvalues(status, regVal, (I2CDevice_writeData(0) * 256) + I2CDevice_writeData(1),
                         0, SPIaddress,
                         SlaveAddr, frmMain.cboInterfaceSel.SelectedIndex) 'add command to debugger listbox
             ElseIf WriteTwoByte = False Then
-                listboxobject.setvalues(status, addrval2, I2CDevice_writeData(0),
+                listboxobject.setvalues(status, regVal, I2CDevice_writeData(0),
                         0, SPIaddress,
                         SlaveAddr, frmMain.cboInterfaceSel.SelectedIndex) 'add command to debugger listbox
             End If
@@ -566,34 +555,30 @@ Module modGlobalSub
                             Optional ByVal IgnoreNack As Boolean = False, Optional ByVal TwoByteRegAddr As Boolean = False,
                             Optional preventStatusHandler As Boolean = False)
 
-        Dim SlaveAddrNack As Byte
-        Dim SlaveAddrWR7 As Byte
+        Dim SlaveAddrWR8 As Byte
 
-        Dim w_NumBytes256 As Byte = 2
-        Dim I2CDevice_writeData256() As Integer
-        Dim Number As Byte
+        Dim NumAddrBytes As Byte = 2
+        Dim I2CDevice_writeAddr() As Integer
 
         Dim I2CDevice_readData() As Integer
 
-        SlaveAddrNack = SlaveAddr
-        SlaveAddrWR7 = (SlaveAddrNack * 2) Or &H0 'shift to left 1 to create 8-bit address
+        SlaveAddrWR8 = (SlaveAddr * 2) Or &H0 'shift to left 1 to create 8-bit address
         If TwoByteRegAddr Then
-            w_NumBytes256 = 2
-            ReDim I2CDevice_writeData256(w_NumBytes256 - 1)
-            I2CDevice_writeData256(0) = regVal \ 256
-            I2CDevice_writeData256(1) = regVal And &HFF
+            NumAddrBytes = 2
+            ReDim I2CDevice_writeAddr(NumAddrBytes - 1)
+            I2CDevice_writeAddr(0) = regVal \ 256
+            I2CDevice_writeAddr(1) = regVal And &HFF
         Else
-            w_NumBytes256 = 1
-            ReDim I2CDevice_writeData256(w_NumBytes256 - 1)
-            I2CDevice_writeData256(0) = regVal
+            NumAddrBytes = 1
+            ReDim I2CDevice_writeAddr(NumAddrBytes - 1)
+            I2CDevice_writeAddr(0) = regVal
         End If
-        Number = NumBytes
-        ReDim I2CDevice_readData(Number)
+        ReDim I2CDevice_readData(NumBytes)
 
-        Dim RDwrdata(Number - 1) As Byte
+        Dim RDwrdata(NumBytes - 1) As Byte
 
         'mivatra command
-        status = HID.isilhid_readI2C(SlaveAddrWR7, Number, w_NumBytes256, I2CDevice_readData, I2CDevice_writeData256, False)
+        status = HID.isilhid_readI2C(SlaveAddrWR8, NumBytes, NumAddrBytes, I2CDevice_readData, I2CDevice_writeAddr, False)
         If (status = False) Then
         Else
             If IgnoreNack AndAlso status = 1 Then
