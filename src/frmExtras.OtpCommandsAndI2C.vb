@@ -81,7 +81,7 @@ Partial Public Class frmExtras
             ' A row with no bit left to burn counts as programmed; a burn that times out does not.
             OTPPGMSUCCESSFUL = True
 
-            Dim miscdata20 As Byte()
+            Dim cmdReadBack As Byte()
             Dim ans As Integer
             Dim optB7_RW As Boolean = False
             Dim count As Integer = 0
@@ -118,9 +118,9 @@ Partial Public Class frmExtras
                     count = 0
                     Do Until optB7_RW = True
                         '<<< POLL OTP_B7_RW UNTIL IT BECOMES 0 WAITING FOR THE WRITE COMPLETION
-                        miscdata20 = ReadI2C(I2Caddress, 0, OTP_RW_CMD_ADDRESS, False, 1, False, False, False)
-                        listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, miscdata20(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
-                        If (miscdata20(0) And &H80) = &H0 Or count >= 10 Then
+                        cmdReadBack = ReadI2C(I2Caddress, 0, OTP_RW_CMD_ADDRESS, False, 1, False, False, False)
+                        listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, cmdReadBack(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
+                        If (cmdReadBack(0) And &H80) = &H0 Or count >= 10 Then
                             optB7_RW = True
                         Else
                             Pause(1)
@@ -155,7 +155,7 @@ Partial Public Class frmExtras
     Private Sub READOTP_OTP_RW_CMD(ByVal index As Integer)
         If index >= (OTPADDRESSSTART - 16) And index <= (OTPADDRESSSTOP - 16) Then
 
-            Dim miscdata19 As Byte()
+            Dim cmdReadBack As Byte()
             Dim ans As Integer
             Dim optB7_RW As Boolean = False
             Dim count As Integer = 0
@@ -176,9 +176,9 @@ Partial Public Class frmExtras
 
             Do Until optB7_RW = True
                 '<<< POLL OTP_B7_RW UNTIL IT BECOMES 0 WAITING FOR THE READ COMPLETION
-                miscdata19 = ReadI2C(I2Caddress, 0, OTP_RW_CMD_ADDRESS, False, 1, False, False, False)
-                listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, miscdata19(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
-                If (miscdata19(0) And &H80) = &H0 Or count >= 10 Then
+                cmdReadBack = ReadI2C(I2Caddress, 0, OTP_RW_CMD_ADDRESS, False, 1, False, False, False)
+                listboxobject.setvalues(status, OTP_RW_CMD_ADDRESS, cmdReadBack(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
+                If (cmdReadBack(0) And &H80) = &H0 Or count >= 10 Then
                     optB7_RW = True 'EXIT LOOP
                 Else
                     Pause(10)
@@ -209,13 +209,13 @@ Partial Public Class frmExtras
     End Sub
 
     Private Sub READOTP_OTP_RD_DATA(ByVal index As Integer)
-        Dim miscdata4 As Byte()
-        miscdata4 = ReadI2C(I2Caddress, 0, OTP_RD_DATA, False, 1, False, False, False)
-        listboxobject.setvalues(status, OTP_RD_DATA, miscdata4(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
+        Dim otpReadData As Byte()
+        otpReadData = ReadI2C(I2Caddress, 0, OTP_RD_DATA, False, 1, False, False, False)
+        listboxobject.setvalues(status, OTP_RD_DATA, otpReadData(0), 1, SPIaddress, I2Caddress, frmMain.cboInterfaceSel.SelectedIndex)
         Pause(1)
-        'Really the 1 byte at miscdata4(0) needs to be compared with each of the addresses in OTP block to see if it is valid.
+        'Really the 1 byte at otpReadData(0) needs to be compared with each of the addresses in OTP block to see if it is valid.
 
-        RegVal2DOTPREAD(index + 16, 0) = miscdata4(0)
+        RegVal2DOTPREAD(index + 16, 0) = otpReadData(0)
 
         For i = 0 To 7
             If ToBinary(RegVal2DOTPREAD(index + 16, 0), i, 1) = "1" Then
