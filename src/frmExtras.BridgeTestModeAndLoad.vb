@@ -174,13 +174,13 @@ Partial Public Class frmExtras
     End Function
     Sub BtnReadGPIO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadGPIO.Click
         'read port
-        Dim mybyte1, mybyte2 As Byte
+        Dim port1, port2 As Byte
         Try
-            status = HID.isilhid_getGPIOvalue(1, mybyte1, mybyte2)
+            status = HID.isilhid_getGPIOvalue(1, port1, port2)
 
             If status = 0 Then
                 For i As Integer = 0 To 7
-                    If ((mybyte1 And (2 ^ i)) >> i And &HFFFFFFFF) Then
+                    If ((port1 And (2 ^ i)) >> i) Then
                         ' Setting CheckState raises ChkGPIOport_CheckedChanged for each box that
                         ' changes, so after a read CurrentGPIO1 and CurrentGPIO2 match the port
                         ' that was read.
@@ -190,7 +190,7 @@ Partial Public Class frmExtras
                     End If
                 Next
                 For i As Integer = 0 To 7
-                    If ((mybyte2 And (2 ^ i)) >> i And &HFFFFFFFF) Then
+                    If ((port2 And (2 ^ i)) >> i) Then
                         CType(getControlFromName(Me, "chkGPIOport_two" & i), CheckBox).CheckState = CheckState.Checked
                     Else
                         CType(getControlFromName(Me, "chkGPIOport_two" & i), CheckBox).CheckState = CheckState.Unchecked
@@ -207,13 +207,10 @@ Partial Public Class frmExtras
 
     Private Sub BtnWriteGPIO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteGPIO.Click
         'write port
-        Dim mybyte1, mybyte2 As Byte
         ' The port bytes come from the values cached by the checkbox handler, not from the
         ' checkboxes directly.
-        mybyte1 = CurrentGPIO1
-        mybyte2 = CurrentGPIO2
         Try
-            status = HID.isilhid_setGPIOvalue(mybyte1, mybyte2)
+            status = HID.isilhid_setGPIOvalue(CurrentGPIO1, CurrentGPIO2)
             If status <> 0 Then HIDnotConnect()
         Catch ex As Exception
             MsgBox(ex.Message)

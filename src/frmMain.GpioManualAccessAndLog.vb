@@ -3,24 +3,24 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Sub BtnReadGPIO_Click(sender As Object, e As EventArgs) Handles btnReadGPIO.Click
-        Dim temp1 As Byte, temp2 As Byte
+        Dim port1 As Byte, port2 As Byte
 
         'read GPIO pins
         Try
-            status = HID.isilhid_getGPIOvalue(1, temp1, temp2)
+            status = HID.isilhid_getGPIOvalue(1, port1, port2)
             If status = 0 Then
                 Dim i As Integer
                 For i = 0 To 7 Step 1
-                    ' Bit i of temp1 drives chkGPIOport_one{i} and bit i of temp2 drives
-                    ' chkGPIOport_two{i}. For example temp1 = 0x05 checks boxes 0 and 2.
-                    If ((temp1 And (2 ^ i)) >> i) Then
+                    ' Bit i of port1 drives chkGPIOport_one{i} and bit i of port2 drives
+                    ' chkGPIOport_two{i}. For example port1 = 0x05 checks boxes 0 and 2.
+                    If ((port1 And (2 ^ i)) >> i) Then
                         CType(getControlFromName(Me, "chkGPIOport_one" & i), CheckBox).CheckState = CheckState.Checked
                     Else
                         CType(getControlFromName(Me, "chkGPIOport_one" & i), CheckBox).CheckState = CheckState.Unchecked
                     End If
                 Next
                 For i = 0 To 7 Step 1
-                    If ((temp2 And (2 ^ i)) >> i) Then
+                    If ((port2 And (2 ^ i)) >> i) Then
                         CType(getControlFromName(Me, "chkGPIOport_two" & i), CheckBox).CheckState = CheckState.Checked
                     Else
                         CType(getControlFromName(Me, "chkGPIOport_two" & i), CheckBox).CheckState = CheckState.Unchecked
@@ -38,11 +38,9 @@ Partial Public Class frmMain
     Private Sub BtnWriteGPIO_Click(sender As Object, e As EventArgs) Handles btnWriteGPIO.Click
         ' The write sends the cached CurrentGPIO1/CurrentGPIO2 values, not the checkbox states
         ' filled in by a read.
-        Dim mygpio1 As Byte = CurrentGPIO1
-        Dim mygpio2 As Byte = CurrentGPIO2
         Try
             'press writeGpio button when the HID is not properly connected to the PC; This TRY...CATCH was to bypass exceptions.
-            status = HID.isilhid_setGPIOvalue(mygpio1, mygpio2)
+            status = HID.isilhid_setGPIOvalue(CurrentGPIO1, CurrentGPIO2)
             If status <> 0 Then HIDnotConnect()
         Catch ex As Exception
             MsgBox(ex.Message)
