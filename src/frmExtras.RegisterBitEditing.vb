@@ -6,7 +6,7 @@ Partial Public Class frmExtras
     Private Sub mnuFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click ' file open
         Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Dim cFileOpen As New OpenFileDialog()
-        Dim strTempString As String = Me.Text
+        Dim old_title As String = Me.Text
         Dim dataline As String()
         Dim i, j, iTempVal, iRegAddrHex As Integer
         Dim RegAddrString, thisString As String
@@ -73,7 +73,7 @@ Partial Public Class frmExtras
                             End If
                         Next
                         MyReader.Close()
-                        Me.Text = strTempString
+                        Me.Text = old_title
                         preventInputPause = False
                         GC.Collect()
                         GC.WaitForPendingFinalizers()
@@ -85,7 +85,7 @@ Partial Public Class frmExtras
             Catch ex As Exception
                 MsgBox(ex.Message & vbNewLine & ex.Source & vbNewLine & ex.StackTrace)
                 If MyReader IsNot Nothing Then MyReader.Close()
-                Me.Text = strTempString
+                Me.Text = old_title
                 preventInputPause = False
             End Try
         End With

@@ -38,11 +38,11 @@ Partial Public Class frmMain
 
         Dim fs_out As System.IO.StreamWriter = Nothing 'file to write to
         Dim dlg As New SaveFileDialog
-        Dim msg As String
+        Dim old_title As String
         Dim r As Integer
         Dim dummycnt As Integer
 
-        msg = Me.Text
+        old_title = Me.Text
 
         'Set its options.
         dlg.Title = "Save File"
@@ -92,7 +92,7 @@ Partial Public Class frmMain
 
                     fs_out.Close()
 
-                    Me.Text = msg
+                    Me.Text = old_title
 
                     GC.Collect()
                     GC.WaitForPendingFinalizers()
@@ -107,7 +107,7 @@ Partial Public Class frmMain
 
             MsgBox(ex.Message)
             If fs_out IsNot Nothing Then fs_out.Close()
-            Me.Text = msg
+            Me.Text = old_title
 
         End Try
 
@@ -121,7 +121,7 @@ Partial Public Class frmMain
 
         Dim fs_in As FileIO.TextFieldParser = Nothing
         Dim dlg As New OpenFileDialog
-        Dim msg As String
+        Dim old_title As String
 
         Dim CurrentFields() As String
         Dim fldcnt As Integer
@@ -129,7 +129,7 @@ Partial Public Class frmMain
         Dim rowcnt As Integer
         Dim x As Integer
 
-        msg = Me.Text
+        old_title = Me.Text
 
         'Set first set of options.
         With dlg
@@ -324,7 +324,7 @@ Partial Public Class frmMain
 
                     fs_in.Close()
 
-                    Me.Text = msg
+                    Me.Text = old_title
 
                     preventInputPause = False
 
@@ -349,7 +349,7 @@ Partial Public Class frmMain
 
             MsgBox(ex.Message & DirectCast(vbCrLf & ex.Source & vbCrLf & ex.StackTrace, String))
             If fs_in IsNot Nothing Then fs_in.Close()
-            Me.Text = msg
+            Me.Text = old_title
             preventInputPause = False
 
         End Try

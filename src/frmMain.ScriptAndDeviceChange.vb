@@ -16,11 +16,11 @@ Partial Public Class frmMain
         Dim MyReader As TextFieldParser = Nothing
         Dim OpenFileDialog As New OpenFileDialog
         Dim parsedString() As String
-        Dim temp As String
+        Dim old_title As String
         Dim YNqueryBoxResponse As MsgBoxResult
         Dim numberLoops As Integer = 1
         ' Saved so the caption can be put back at EndScript.
-        temp = Me.Text
+        old_title = Me.Text
         OpenFileDialog.Title = "Select File to Open"                                        'open a file dialog box so that the user can select the intended text file to load.
         OpenFileDialog.RestoreDirectory = True                                              'sets to remember the directory
         OpenFileDialog.Filter = "Plain Text (*.txt)|*.txt"                                  'will filter for a limited number of file types
@@ -211,7 +211,7 @@ NextLine:
 ' Reached both at the normal end of the file and by every GoTo EndScript.
 EndScript:
                 MyReader.Close()                                                                'close the text reader object
-                Me.Text = temp
+                Me.Text = old_title
                 GC.Collect()                                                                    'throwing out the garbage
                 GC.WaitForPendingFinalizers()
                 GC.Collect()
@@ -220,7 +220,7 @@ EndScript:
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)                        'catch any exceptions and display them in a message box
             If MyReader IsNot Nothing Then MyReader.Close()
-            Me.Text = temp
+            Me.Text = old_title
         End Try
     End Sub
     ''' <summary>

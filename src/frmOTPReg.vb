@@ -110,7 +110,6 @@ Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handle
 
     Dim currentFile As FileIO.TextFieldParser = Nothing
     Dim openFileDialog1 As New OpenFileDialog()
-    Dim strName As String = Me.Text
     Dim ConfData As UInt16
     openFileDialog1.Title = "Select File to Open"
     openFileDialog1.RestoreDirectory = True
