@@ -191,17 +191,15 @@ cboDeviceAddr1.SelectedIndexChanged
     Private Sub btnWriteI2Caddr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrite30.Click, btnWrite31.Click
 
         Dim index As Integer = getControlIndex(CType(sender, System.Windows.Forms.Button))
-        Dim x As Integer
-        x = index
 
         Dim I2Cdata2b(0) As Integer ' will be used to remove byte casing error when passing Registervalue to regeister now using bit fields in .Write_REG= because too many input variables.
-        I2Cdata2b(0) = RegVal2D(x, 0) ' fecth the value for I2C
+        I2Cdata2b(0) = RegVal2D(index, 0) ' fecth the value for I2C
 
         ' Only the button with index 30 acts. A click on the other handled button does nothing.
         If index = 30 Then
             ' The write still goes to the old I2Caddress. Only after status 0 does the tool switch
             ' to I2CaddrSel, so the new address must be chosen in cboDeviceAddr0 before the click.
-            WriteI2C(I2Caddress, 0, 0, x, 0, I2Cdata2b(0), False, False, False, False, False, 0, 30, False, False)
+            WriteI2C(I2Caddress, 0, 0, index, 0, I2Cdata2b(0), False, False, False, False, False, 0, 30, False, False)
             If status = 0 Then
                 I2Caddress = I2CaddrSel
                 I2CaddressSave = I2Caddress

@@ -268,36 +268,31 @@ EndScript:
     Private Sub btnEmulationMode_Click(sender As Object, e As EventArgs) Handles btnEmulationMode.Click
         Dim regAddress As UShort
         Dim DataToWrite As Byte
-        Dim reg As Integer
         regAddress = 17
         READ_REGISTER_BUTTON_EMULATE(regAddress)
         DataToWrite = 132
-        reg = regAddress
         ' This uses the I2Caddress outside this method, not the script routine's local of the same
         ' name.
-        WriteI2C(I2Caddress, 0, 0, reg, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
+        WriteI2C(I2Caddress, 0, 0, regAddress, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
         Sleep(20)
 
         regAddress = 20
         READ_REGISTER_BUTTON_EMULATE(regAddress)
         ' The read of this register comes first so the OR below starts from its current value.
         DataToWrite = RegVal2DRead(20, 0) Or &H80
-        reg = regAddress
-        WriteI2C(I2Caddress, 0, 0, reg, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
+        WriteI2C(I2Caddress, 0, 0, regAddress, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
         Sleep(20)
 
         regAddress = 18
         READ_REGISTER_BUTTON_EMULATE(regAddress)
         DataToWrite = RegVal2DRead(18, 0) Or &H80
-        reg = regAddress
-        WriteI2C(I2Caddress, 0, 0, reg, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
+        WriteI2C(I2Caddress, 0, 0, regAddress, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
         Sleep(20)
 
         regAddress = 5
         READ_REGISTER_BUTTON_EMULATE(regAddress)
         DataToWrite = RegVal2DRead(5, 0) Or &H80
-        reg = regAddress
-        WriteI2C(I2Caddress, 0, 0, reg, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
+        WriteI2C(I2Caddress, 0, 0, regAddress, 0, DataToWrite, False, False, False, False, False, 0, 30, False, False)
         Sleep(20)
 
 
