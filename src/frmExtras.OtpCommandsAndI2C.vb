@@ -243,7 +243,6 @@ Partial Public Class frmExtras
         If UseBit14 AndAlso EEwrite Then
             MSBMask = &H40
         End If
-        Dim RegAddr As Integer
 
         If WPactive = False Then
             SlaveAddr7 = WPSlaveAddr
@@ -267,11 +266,10 @@ Partial Public Class frmExtras
             End If
 
             status = HID.isilhid_writeI2C(SlaveAddr8, NumBytes, NumAddrBytes, DataArr, AddrArr, False)
-            RegAddr = regVal
             If WriteTwoByte = True Then
-                listboxobject.setvalues(status, RegAddr, DataArr(0) * 256 + DataArr(1), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, regVal, DataArr(0) * 256 + DataArr(1), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
             ElseIf WriteTwoByte = False Then
-                listboxobject.setvalues(status, RegAddr, DataArr(0), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, regVal, DataArr(0), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
             End If
 
             ' A status of 1 is accepted only when IgnoreNack is set. Any other nonzero status
@@ -303,11 +301,9 @@ Partial Public Class frmExtras
             AddrArr(1) = &HE2
             If TwoByteWrite = False Then
                 DataArr(0) = &HDD
-                myreg = CByte(DataArr(0))
             Else
                 DataArr(0) = 0
                 DataArr(1) = &HDD
-                myreg = CByte(DataArr(1))
             End If
 
             status = HID.isilhid_writeI2C(WPAddr8, NumBytes, NumAddrBytes, DataArr, AddrArr, False)
@@ -327,11 +323,10 @@ Partial Public Class frmExtras
             End If
 
             status = HID.isilhid_writeI2C(SlaveAddr8, NumBytes, NumAddrBytes, DataArr, AddrArr, False)
-            Dim WPRegAddr As Integer = regVal
             If WriteTwoByte = True Then
-                listboxobject.setvalues(status, WPRegAddr, DataArr(0) * 256 + DataArr(1), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, regVal, DataArr(0) * 256 + DataArr(1), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
             ElseIf WriteTwoByte = False Then
-                listboxobject.setvalues(status, WPRegAddr, DataArr(0), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
+                listboxobject.setvalues(status, regVal, DataArr(0), 0, SPIaddress, SlaveAddr7, frmMain.cboInterfaceSel.SelectedIndex)
             End If
             If status = 0 Then
             Else

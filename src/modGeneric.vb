@@ -34,7 +34,6 @@ Module modGeneric
     Public myRegAddrMax As Integer = 255
     Public Const REGISTERMAX As Integer = &HFF
     Public TwoByteWrite As Boolean = False
-    Public myreg As Byte
 
     'paged devices
     Public isPMIC As Boolean = False
